@@ -1,0 +1,56 @@
+Partial Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TxtMenuShowDelay As System.Windows.Forms.ComboBox
+    Friend WithEvents btnPerformanceOptions As System.Windows.Forms.Button
+    Friend WithEvents Panel19 As System.Windows.Forms.Panel
+    Friend WithEvents Label103 As System.Windows.Forms.Label
+    Friend WithEvents BtnUAClauncher As System.Windows.Forms.Button
+    Friend WithEvents chkPromptforcredentials As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Label104 As System.Windows.Forms.Label
+    Friend WithEvents Panel21 As System.Windows.Forms.Panel
+    Friend WithEvents Panel20 As System.Windows.Forms.Panel
+    Friend WithEvents Label105 As System.Windows.Forms.Label
+    Friend WithEvents Label106 As System.Windows.Forms.Label
+    Friend WithEvents help9 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox13 As System.Windows.Forms.PictureBox
+    Friend WithEvents BtnLogonTools As System.Windows.Forms.Button
+    Friend WithEvents BtnPassword As System.Windows.Forms.Button
+    Friend WithEvents BtnRemovePassword As System.Windows.Forms.Button
+    Friend WithEvents Process1 As System.Diagnostics.Process
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents BtnUserAccounts As System.Windows.Forms.Button
+    Friend WithEvents Button17 As System.Windows.Forms.Button
+    Friend WithEvents btncmdColor As System.Windows.Forms.Button
+    Friend WithEvents BtnTools As System.Windows.Forms.Button
+    Friend WithEvents ChkCtrlAltDel As System.Windows.Forms.CheckBox
+    Friend WithEvents TxtCopyGuid As System.Windows.Forms.TextBox
+    Friend WithEvents BtnSystemRestore As System.Windows.Forms.Button
+    Friend WithEvents BackgroundWorker1 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents ContextMenu1 As System.Windows.Forms.ContextMenu
+    Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem5 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem2 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem3 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem4 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem7 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem6 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem8 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem9 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem10 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem11 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem12 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem13 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem14 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem15 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem16 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem17 As System.Windows.Forms.MenuItem
+    Friend WithEvents Label90 As System.Windows.Forms.Label
+    Friend WithEvents BtnRestoreEaseOAC As System.Windows.Forms.Button
+    Friend WithEvents Button18 As System.Windows.Forms.Button
+    Friend WithEvents btnCustomTools As System.Windows.Forms.Button
+    Friend WithEvents ChkControlPanelRestrict As System.Windows.Forms.CheckBox
+    Friend WithEvents help10 As System.Windows.Forms.PictureBox
+End Class

@@ -1,0 +1,5 @@
+Partial Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+
+End Class

@@ -1,0 +1,56 @@
+Partial Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TbDesktopIcons As System.Windows.Forms.TabPage
+    Friend WithEvents BtnAddOem As System.Windows.Forms.Button
+    Friend WithEvents TxtPhone As System.Windows.Forms.TextBox
+    Friend WithEvents TxtTime As System.Windows.Forms.TextBox
+    Friend WithEvents TxtWebsite As System.Windows.Forms.TextBox
+    Friend WithEvents TxtModel As System.Windows.Forms.TextBox
+    Friend WithEvents TxtManufacturer As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents PictOEMlogo As System.Windows.Forms.PictureBox
+    Friend WithEvents BtnOEM As System.Windows.Forms.Button
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox10 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents ChkNetworkIcon As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkPublicFolder As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkControlPanel As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkUsernameFolder As System.Windows.Forms.CheckBox
+    Friend WithEvents BtnHackWEI As System.Windows.Forms.Button
+    Friend WithEvents BtnEnableHibernation As System.Windows.Forms.Button
+    Friend WithEvents BtnAuroraWinSat As System.Windows.Forms.Button
+    Friend WithEvents btnAuroraBoot As System.Windows.Forms.Button
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents CmdDisHibernation As System.Windows.Forms.Button
+    Friend WithEvents BtnSysInfo As System.Windows.Forms.Button
+    Friend WithEvents PctIcon2 As System.Windows.Forms.PictureBox
+    Friend WithEvents CmdBrowseIcon2 As System.Windows.Forms.Button
+    Friend WithEvents CmdBrowseIcon6 As System.Windows.Forms.Button
+    Friend WithEvents CmdBrowseIcon5 As System.Windows.Forms.Button
+    Friend WithEvents CmdBrowseIcon4 As System.Windows.Forms.Button
+    Friend WithEvents CmdBrowseIcon3 As System.Windows.Forms.Button
+    Friend WithEvents CmdBrowseIcon12 As System.Windows.Forms.Button
+    Friend WithEvents CmdBrowseIcon11 As System.Windows.Forms.Button
+    Friend WithEvents CmdBrowseIcon10 As System.Windows.Forms.Button
+    Friend WithEvents CmdBrowseIcon14 As System.Windows.Forms.Button
+    Friend WithEvents CmdBrowseIcon13 As System.Windows.Forms.Button
+    Friend WithEvents CmdBrowseIcon7 As System.Windows.Forms.Button
+    Friend WithEvents PctIcon6 As System.Windows.Forms.PictureBox
+    Friend WithEvents PctIcon5 As System.Windows.Forms.PictureBox
+    Friend WithEvents PctIcon1 As System.Windows.Forms.PictureBox
+    Friend WithEvents CmdBrowseIcon1 As System.Windows.Forms.Button
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,53 @@
+Partial Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CmdBrowseIcon16 As System.Windows.Forms.Button
+    Friend WithEvents BtnIcondefault17 As System.Windows.Forms.Button
+    Friend WithEvents BtnIcondefault16 As System.Windows.Forms.Button
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents ChkTimeServices As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkClearPageFile As System.Windows.Forms.CheckBox
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents CmdDelPwd As System.Windows.Forms.Button
+    Friend WithEvents CmdDelCookies As System.Windows.Forms.Button
+    Friend WithEvents CmdDelFormData As System.Windows.Forms.Button
+    Friend WithEvents CmdDelHistory As System.Windows.Forms.Button
+    Friend WithEvents CmdTempInternetFiles As System.Windows.Forms.Button
+    Friend WithEvents BtnDeleteAllHistory As System.Windows.Forms.Button
+    Friend WithEvents ChkIncreaseIEConn As System.Windows.Forms.CheckBox
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents TabMiscellaneous As System.Windows.Forms.TabPage
+    Friend WithEvents BtnView4 As System.Windows.Forms.Button
+    Friend WithEvents BtnSet5 As System.Windows.Forms.Button
+    Friend WithEvents CbAurora As System.Windows.Forms.ComboBox
+    Friend WithEvents lblAuroraPreset As System.Windows.Forms.Label
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents BtnClearDNSCache As System.Windows.Forms.Button
+    Friend WithEvents BtnResetView As System.Windows.Forms.Button
+    Friend WithEvents BtnSFC As System.Windows.Forms.Button
+    Friend WithEvents BtnWinFlog As System.Windows.Forms.Button
+    Friend WithEvents BtnShowComp As System.Windows.Forms.Button
+    Friend WithEvents BtnHideComp As System.Windows.Forms.Button
+    Friend WithEvents ChkNTFS2 As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkNTFS1 As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkNotepad As System.Windows.Forms.CheckBox
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents TxtBrowseDW As System.Windows.Forms.TextBox
+    Friend WithEvents BtnBrowseDW As System.Windows.Forms.Button
+    Friend WithEvents ChkMonOff As System.Windows.Forms.CheckBox
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents Button6 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents TabControl2 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents chkShowLetterFirst As System.Windows.Forms.CheckBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents ChkRemoveDriveLetter As System.Windows.Forms.CheckBox
+    Friend WithEvents TxtLogonPrompt As System.Windows.Forms.TextBox
+End Class

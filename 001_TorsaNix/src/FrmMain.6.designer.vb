@@ -1,0 +1,50 @@
+Partial Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ChkNoLowDiskSpChecks As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkDisableBallonTips As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkDisableFailedDNSCaching As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkDisableMobilityCenter As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkDisableTaskbarThumbnail As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkDisableSidebar As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkNoWinKey As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkPwdScreensaver As System.Windows.Forms.CheckBox
+    Friend WithEvents BtnContextNetwork As System.Windows.Forms.Button
+    Friend WithEvents BtnContextCP As System.Windows.Forms.Button
+    Friend WithEvents BtnContextDesktop As System.Windows.Forms.Button
+    Friend WithEvents BtnContextInternet As System.Windows.Forms.Button
+    Friend WithEvents BtnContextComp As System.Windows.Forms.Button
+    Friend WithEvents LstContextMenu As System.Windows.Forms.ListBox
+    Friend WithEvents BtnBrowseContext As System.Windows.Forms.Button
+    Friend WithEvents TxtCommand As System.Windows.Forms.TextBox
+    Friend WithEvents TxtAddEntry As System.Windows.Forms.TextBox
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents BtnRemoveContext As System.Windows.Forms.Button
+    Friend WithEvents BtnAddContext As System.Windows.Forms.Button
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents BtnResetTools As System.Windows.Forms.Button
+    Friend WithEvents Button10 As System.Windows.Forms.Button
+    Friend WithEvents Button9 As System.Windows.Forms.Button
+    Friend WithEvents SelectDir As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents BtnKey As System.Windows.Forms.Button
+    Friend WithEvents BtnContextStartMenu As System.Windows.Forms.Button
+    Friend WithEvents BtnBackupContextMenu As System.Windows.Forms.Button
+    Friend WithEvents BtnContextNew As System.Windows.Forms.Button
+    Friend WithEvents BtnContextDisk As System.Windows.Forms.Button
+    Friend WithEvents BtnContextExplorerAllfiles As System.Windows.Forms.Button
+    Friend WithEvents ChkDisallowFlip3D As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkMapNetworkDriveRemove As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkNoChangingWallPaper As System.Windows.Forms.CheckBox
+    Friend WithEvents lblButton As System.Windows.Forms.Label
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents LstClick As System.Windows.Forms.ListBox
+    Friend WithEvents CbTypeURL As System.Windows.Forms.ComboBox
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents BtnClearTypeURL As System.Windows.Forms.Button
+    Friend WithEvents BtnDelURLType As System.Windows.Forms.Button
+    Friend WithEvents ChkDisableHomepage As System.Windows.Forms.CheckBox
+    Friend WithEvents BtnURLRefresh As System.Windows.Forms.Button
+    Friend WithEvents ChkDisableLanSettings As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+End Class

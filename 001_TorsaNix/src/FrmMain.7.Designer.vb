@@ -1,0 +1,51 @@
+Partial Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LinkLabel4 As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents LinkLabel2 As System.Windows.Forms.LinkLabel
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Button8 As System.Windows.Forms.Button
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents cbDriveLabel As System.Windows.Forms.ComboBox
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents BtnDriveLabelRemove As System.Windows.Forms.Button
+    Friend WithEvents TxtRecentItems As System.Windows.Forms.TextBox
+    Friend WithEvents BtnDriveLabelAdd As System.Windows.Forms.Button
+    Friend WithEvents TxtDriveLabel As System.Windows.Forms.TextBox
+    Friend WithEvents Label71 As System.Windows.Forms.Label
+    Friend WithEvents Button11 As System.Windows.Forms.Button
+    Friend WithEvents Button12 As System.Windows.Forms.Button
+    Friend WithEvents BtnTweakReset As System.Windows.Forms.Button
+    Friend WithEvents BtnMyTweaker As System.Windows.Forms.Button
+    Friend WithEvents TxtMyTweaker6 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtMyTweaker3 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtMyTweaker5 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtMyTweaker2 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtMyTweaker4 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtMyTweaker1 As System.Windows.Forms.TextBox
+    Friend WithEvents ChkMyTweaker6 As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkMyTweaker5 As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkMyTweaker3 As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkMyTweaker4 As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkMyTweaker2 As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkMyTweaker1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Label70 As System.Windows.Forms.Label
+    Friend WithEvents LinkLabel3 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkLabel5 As System.Windows.Forms.LinkLabel
+    Friend WithEvents ChkStartSearch As System.Windows.Forms.CheckBox
+    Friend WithEvents Label74 As System.Windows.Forms.Label
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents BtnunInstall As System.Windows.Forms.Button
+    Friend WithEvents LinkLabel6 As System.Windows.Forms.LinkLabel
+    Friend WithEvents BtnIndividual As System.Windows.Forms.Button
+    Friend WithEvents BtnResetAll As System.Windows.Forms.Button
+    Friend WithEvents ChkEject As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkTakeOwn2 As System.Windows.Forms.CheckBox
+    Friend WithEvents LinkLabel7 As System.Windows.Forms.LinkLabel
+    Friend WithEvents ChkRestorePoint As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkCurrentUserOwnership As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,55 @@
+Partial Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ChkSafelyRemoveHardware As System.Windows.Forms.CheckBox
+    Friend WithEvents BtnResetFolderDownload As System.Windows.Forms.Button
+    Friend WithEvents LinkLabel8 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkLabel9 As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblVolLabel As System.Windows.Forms.Label
+    Friend WithEvents SpeakContextMenu As System.Windows.Forms.Label
+    Friend WithEvents ChkSpeech As System.Windows.Forms.CheckBox
+    Friend WithEvents LinkLabel10 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkLabel11 As System.Windows.Forms.LinkLabel
+    Friend WithEvents ChkHideFile As System.Windows.Forms.CheckBox
+    Friend WithEvents btnDel As System.Windows.Forms.Button
+    Friend WithEvents ChkHideFolder As System.Windows.Forms.CheckBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents ChkPreventDeltemp As System.Windows.Forms.CheckBox
+    Friend WithEvents Label75 As System.Windows.Forms.Label
+    Friend WithEvents ChkFolderOptions As System.Windows.Forms.CheckBox
+    Friend WithEvents LinkLabel12 As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents TabMore As System.Windows.Forms.TabPage
+    Friend WithEvents lblSettings As System.Windows.Forms.Label
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents RbFolder As System.Windows.Forms.RadioButton
+    Friend WithEvents ChkUser As System.Windows.Forms.CheckBox
+    Friend WithEvents RbFile As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents RbControlPanel As System.Windows.Forms.RadioButton
+    Friend WithEvents RbComputer As System.Windows.Forms.RadioButton
+    Friend WithEvents TxtIcon As System.Windows.Forms.TextBox
+    Friend WithEvents BtnNew As System.Windows.Forms.Button
+    Friend WithEvents BtnSet As System.Windows.Forms.Button
+    Friend WithEvents BtnBrowse2 As System.Windows.Forms.Button
+    Friend WithEvents BtnBrowse1 As System.Windows.Forms.Button
+    Friend WithEvents TxtToolTip As System.Windows.Forms.TextBox
+    Friend WithEvents TxtName As System.Windows.Forms.TextBox
+    Friend WithEvents TxtFileFolder As System.Windows.Forms.TextBox
+    Friend WithEvents Label77 As System.Windows.Forms.Label
+    Friend WithEvents Label78 As System.Windows.Forms.Label
+    Friend WithEvents Label79 As System.Windows.Forms.Label
+    Friend WithEvents Label80 As System.Windows.Forms.Label
+    Friend WithEvents Label81 As System.Windows.Forms.Label
+    Friend WithEvents cbFiletype As System.Windows.Forms.ComboBox
+    Friend WithEvents Button14 As System.Windows.Forms.Button
+    Friend WithEvents Button13 As System.Windows.Forms.Button
+    Friend WithEvents Label82 As System.Windows.Forms.Label
+    Friend WithEvents Button15 As System.Windows.Forms.Button
+    Friend WithEvents lblFtypeicon As System.Windows.Forms.Label
+    Friend WithEvents CbFileType2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label83 As System.Windows.Forms.Label
+    Friend WithEvents TxtContextMenuIcon As System.Windows.Forms.TextBox
+    Friend WithEvents Label84 As System.Windows.Forms.Label
+    Friend WithEvents BtnCMIconBrowse As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,52 @@
+Partial Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents BtnAeroOff As System.Windows.Forms.Button
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents TxtLogo As System.Windows.Forms.TextBox
+    Friend WithEvents OpenFileDg As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents ChkWinbubble As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkSpeedStartMenu As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkRemoveArrow As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkIEDesktop As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkAeroOff As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkAeroOn As System.Windows.Forms.CheckBox
+    Friend WithEvents CbBubbles As System.Windows.Forms.ComboBox
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents CbShortCut As System.Windows.Forms.ComboBox
+    Friend WithEvents PicShortcutIcon As System.Windows.Forms.PictureBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents BtnAeroOffPermanent As System.Windows.Forms.Button
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents BtnAeroOff2 As System.Windows.Forms.Button
+    Friend WithEvents ChkBlackBack As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkShadowBubbles As System.Windows.Forms.CheckBox
+    Friend WithEvents TxtNumRibbons As System.Windows.Forms.TextBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents TxtRibbonWidth As System.Windows.Forms.TextBox
+    Friend WithEvents BtnView2 As System.Windows.Forms.Button
+    Friend WithEvents BtnView1 As System.Windows.Forms.Button
+    Friend WithEvents BtnSet2 As System.Windows.Forms.Button
+    Friend WithEvents BtnSet1 As System.Windows.Forms.Button
+    Friend WithEvents CbRibbon As System.Windows.Forms.ComboBox
+    Friend WithEvents BtnView3 As System.Windows.Forms.Button
+    Friend WithEvents BtnSet3 As System.Windows.Forms.Button
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents TxtMystify As System.Windows.Forms.TextBox
+    Friend WithEvents CbMystify As System.Windows.Forms.ComboBox
+    Friend WithEvents BtnSet4 As System.Windows.Forms.Button
+    Friend WithEvents ChkNoDrives As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkDisableG As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkDisableF As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkDisableA As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkDisableH As System.Windows.Forms.CheckBox
+    Friend WithEvents BtnMMC As System.Windows.Forms.Button
+    Friend WithEvents SaveFileDg As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents ChkSpeedupSearch3 As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkSpeedupSearch2 As System.Windows.Forms.CheckBox
+    Friend WithEvents TxtOtherStartup2 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtOtherStartup3 As System.Windows.Forms.TextBox
+End Class
