@@ -125,5 +125,4 @@ Public Class frmCommandPromptColor
         Me.Close()
     End Sub
 
-    Public Declare Auto Function ExtractIcon Lib "shell32" (ByVal hInstance As IntPtr, ByVal lpszExeFileName As String, ByVal nIconIndex As Integer) As IntPtr
 End Class
