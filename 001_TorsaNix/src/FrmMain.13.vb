@@ -350,17 +350,17 @@ Partial Public Class FrmMain
             ' The flags are checked in this order and the first match wins. For example, a value
             ' with both the LAN and proxy bits set is reported as "LAN.". If no flag matches,
             ' ConnectionStateString keeps its previous value.
-            If Value And ConnectionState.INTERNET_CONNECTION_LAN Then
+            If Value And InetConnState.lan Then
                 ConnectionStateString = "LAN."
-            ElseIf Value And ConnectionState.INTERNET_CONNECTION_MODEM Then
+            ElseIf Value And InetConnState.modem Then
                 ConnectionStateString = "Modem."
-            ElseIf Value And ConnectionState.INTERNET_CONNECTION_CONFIGURED Then
+            ElseIf Value And InetConnState.configured Then
                 ConnectionStateString = "Configured."
-            ElseIf Value And ConnectionState.INTERNET_CONNECTION_PROXY Then
+            ElseIf Value And InetConnState.proxy Then
                 ConnectionStateString = "Proxy"
-            ElseIf Value And ConnectionState.INTERNET_CONNECTION_RAS_INSTALLED Then
+            ElseIf Value And InetConnState.ras Then
                 ConnectionStateString = "RAS."
-            ElseIf Value And ConnectionState.INTERNET_CONNECTION_OFFLINE Then
+            ElseIf Value And InetConnState.offline Then
                 ConnectionStateString = "Offline."
 
             End If
