@@ -25,7 +25,7 @@ Partial Public Class FrmMain
                 TxtAddEntry.Enabled = True
                 TxtCommand.Enabled = True
                 TxtContextMenuIcon.Enabled = True
-                ShortcutIconList.ChkUser.Visible = True
+                FrmMyComputer.ChkAllUsers.Visible = True
                 btnHideCP.Visible = True
 
                 If MessageBox.Show("Search mode has been activated, you can now browse and edit the existing right click menus." & vbNewLine & vbNewLine & "Note: This mode is only recommended to users that already read the documentations." & vbNewLine & vbNewLine & "Do you want to read it first?", "WinBubbles Search Mode", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = Windows.Forms.DialogResult.Yes Then
@@ -43,7 +43,7 @@ Partial Public Class FrmMain
                     ' Leaving search mode also clears the menu list and LstContextMenu.Tag, hides
                     ' BtnContextNew and sets the Add button text back to "Add".
                     BtnContextNew_Click(Me, System.EventArgs.Empty)
-                    ShortcutIconList.ChkUser.Visible = False
+                    FrmMyComputer.ChkAllUsers.Visible = False
                     btnHideCP.Visible = False
                     MessageBox.Show("Thank you for using the option.", "WinBubble", MessageBoxButtons.OK)
                 End If

@@ -326,9 +326,9 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
-        ShortcutIconList.Show(Me)
-        ShortcutIconList.Tag = "shortcuticonlist"
-        ShortcutIconList.ChkUser.Visible = False
+        FrmMyComputer.Show(Me)
+        FrmMyComputer.Tag = "shortcuticonlist"
+        FrmMyComputer.ChkAllUsers.Visible = False
     End Sub
 
     Private Sub BtnBrowse1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBrowse1.Click
@@ -410,8 +410,8 @@ Partial Public Class FrmMain
 
     Private Sub btnHideCP_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnHideCP.Click
         ' Opens the shortcut list with the Control Panel option preselected.
-        ShortcutIconList.Show(Me)
-        ShortcutIconList.RbControlPanel.Checked = True
+        FrmMyComputer.Show(Me)
+        FrmMyComputer.RbControlPanel.Checked = True
 
     End Sub
 

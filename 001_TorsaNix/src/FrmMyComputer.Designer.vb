@@ -31,6 +31,7 @@ Partial Class FrmMyComputer
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
         Me.RbControlPanel = New System.Windows.Forms.RadioButton
         Me.RbComputer = New System.Windows.Forms.RadioButton
+        Me.RbDesktop = New System.Windows.Forms.RadioButton
         Me.TxtIcon = New System.Windows.Forms.TextBox
         Me.BtnNew = New System.Windows.Forms.Button
         Me.BtnSet = New System.Windows.Forms.Button
@@ -103,7 +104,7 @@ Partial Class FrmMyComputer
         Me.Panel2.Controls.Add(Me.Label71)
         Me.Panel2.Location = New System.Drawing.Point(18, 52)
         Me.Panel2.Name = "Panel2"
-        Me.Panel2.Size = New System.Drawing.Size(400, 187)
+        Me.Panel2.Size = New System.Drawing.Size(400, 190)
         Me.Panel2.TabIndex = 2
         '
         'RbFolder
@@ -142,9 +143,10 @@ Partial Class FrmMyComputer
         '
         Me.GroupBox1.Controls.Add(Me.RbControlPanel)
         Me.GroupBox1.Controls.Add(Me.RbComputer)
+        Me.GroupBox1.Controls.Add(Me.RbDesktop)
         Me.GroupBox1.Location = New System.Drawing.Point(209, 120)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(103, 53)
+        Me.GroupBox1.Size = New System.Drawing.Size(103, 66)
         Me.GroupBox1.TabIndex = 0
         Me.GroupBox1.TabStop = False
         '
@@ -169,6 +171,17 @@ Partial Class FrmMyComputer
         Me.RbComputer.TabStop = True
         Me.RbComputer.Text = "Computer"
         Me.RbComputer.UseVisualStyleBackColor = True
+        '
+        'RbDesktop
+        '
+        Me.RbDesktop.AutoSize = True
+        Me.RbDesktop.Location = New System.Drawing.Point(6, 46)
+        Me.RbDesktop.Name = "RbDesktop"
+        Me.RbDesktop.Size = New System.Drawing.Size(65, 17)
+        Me.RbDesktop.TabIndex = 2
+        Me.RbDesktop.TabStop = True
+        Me.RbDesktop.Text = "Desktop"
+        Me.RbDesktop.UseVisualStyleBackColor = True
         '
         'TxtIcon
         '
@@ -420,6 +433,7 @@ Partial Class FrmMyComputer
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents RbControlPanel As System.Windows.Forms.RadioButton
     Friend WithEvents RbComputer As System.Windows.Forms.RadioButton
+    Friend WithEvents RbDesktop As System.Windows.Forms.RadioButton
     Friend WithEvents Button14 As System.Windows.Forms.Button
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents ChkAdminTools As System.Windows.Forms.CheckBox

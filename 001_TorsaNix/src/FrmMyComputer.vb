@@ -6,13 +6,67 @@ Imports Microsoft.Win32
 
 
 Public Class FrmMyComputer
+    ' Key names (CLSIDs) of the items listed in LstList, in the same order.
+    Private ItemKeys As New List(Of String)
+
     Private Sub FrmMyComputer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         RbComputer.Checked = True
         RbFile.Checked = True
-        ChkAllUsers.Checked = True
+        ' Current user is the start, the hive FrmMain's BtnSet_Click writes to, so the list shown
+        ' by "Hide/Show Items" (which hides this box) holds the items added there.
+        ChkAllUsers.Checked = False
         ' Setting Checked in code does not raise Click, so Tag is set here to match the initial
         ' checked state. Tag must hold a root hive name because it starts every registry path.
-        ChkAllUsers.Tag = "HKEY_LOCAL_MACHINE"
+        ChkAllUsers.Tag = "HKEY_CURRENT_USER"
+    End Sub
+
+    ' Path, under the hive, of the NameSpace key of the place chosen by the radio buttons.
+    Private Function NameSpacePath() As String
+        Dim Place As String = "MyComputer"
+        If RbControlPanel.Checked Then Place = "ControlPanel"
+        If RbDesktop.Checked Then Place = "Desktop"
+        Return "Software\Microsoft\Windows\CurrentVersion\Explorer\" & Place & "\NameSpace"
+    End Function
+
+    ' Opens that NameSpace key in HKEY_LOCAL_MACHINE (all users, box checked) or
+    ' HKEY_CURRENT_USER; Nothing when the key does not exist.
+    Private Function OpenNameSpace(ByVal writable As Boolean) As RegistryKey
+        If ChkAllUsers.Checked Then Return Registry.LocalMachine.OpenSubKey(NameSpacePath, writable)
+        Return Registry.CurrentUser.OpenSubKey(NameSpacePath, writable)
+    End Function
+
+    ' Lists the items of the chosen place and hive by name: the key's default value, which
+    ' BtnSet_Click writes from TxtName, or the CLSID when it has none.
+    Private Sub LoadList()
+        LstList.Items.Clear()
+        ItemKeys.Clear()
+        Dim Key As RegistryKey = OpenNameSpace(False)
+        If Key Is Nothing Then Exit Sub
+        For Each Clsid As String In Key.GetSubKeyNames()
+            Dim ItemName As String = Key.OpenSubKey(Clsid).GetValue("", "")
+            If ItemName = "" Then ItemName = Clsid
+            LstList.Items.Add(ItemName)
+            ItemKeys.Add(Clsid)
+        Next
+        Key.Close()
+    End Sub
+
+    Private Sub BtnRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnRemove.Click
+        Try
+            If LstList.SelectedIndex = -1 Then
+                MessageBox.Show("Please select the item first.", "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Exit Sub
+            End If
+            ' Deleting the NameSpace entry takes the item out of Computer, Control Panel or the
+            ' Desktop. Its CLSID under HKEY_CLASSES_ROOT stays, as Windows' own items need theirs.
+            Dim Key As RegistryKey = OpenNameSpace(True)
+            Key.DeleteSubKeyTree(ItemKeys(LstList.SelectedIndex))
+            Key.Close()
+            LoadList()
+            MessageBox.Show("Selected item has been removed.", "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Catch ex As System.Exception
+            MessageBox.Show("Error: " & ex.Message, "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
     Private Sub ChkAllUsers_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkAllUsers.Click
         If ChkAllUsers.CheckState = CheckState.Checked Then
@@ -27,10 +81,11 @@ Public Class FrmMyComputer
             ' Guid.ToString gives no braces, so they are added to form the key name. Each click
             ' makes a fresh GUID, so repeated Set adds entries rather than overwriting.
             MyGuid = "{" & System.Guid.NewGuid.ToString & "}"
-            My.Computer.Registry.SetValue(ChkAllUsers.Tag & "\Software\Microsoft\Windows\CurrentVersion\Explorer\MyComputer\NameSpace\" & MyGuid, Nothing, Nothing, RegistryValueKind.String)
+            My.Computer.Registry.SetValue(ChkAllUsers.Tag & "\" & NameSpacePath() & "\" & MyGuid, Nothing, TxtName.Text, RegistryValueKind.String)
             ' The CLSID keys always go under HKEY_CLASSES_ROOT, whatever ChkAllUsers says.
-            My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\" & MyGuid & "\Shell\Open\command", TxtIcon.Text, Nothing, RegistryValueKind.String)
-            My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\" & MyGuid & "\DefaultIcon", TxtIcon.Text, Nothing, RegistryValueKind.String)
+            My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\" & MyGuid & "\Shell\Open\command", Nothing, TxtFileFolder.Text, RegistryValueKind.String)
+            My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\" & MyGuid & "\DefaultIcon", Nothing, TxtIcon.Text, RegistryValueKind.String)
+            LoadList()
         Catch ex As System.Exception
             ' Writes made before a failure stay in place.
             MessageBox.Show("Error: " & ex.Message, "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -41,7 +96,7 @@ Public Class FrmMyComputer
 
 
     Private Sub ChkAllUsers_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkAllUsers.CheckedChanged
-
+        LoadList()
     End Sub
 
     Private Sub BtnView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -49,8 +104,9 @@ Public Class FrmMyComputer
     End Sub
 
   
-    Private Sub RbComputer_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RbComputer.CheckedChanged
-
+    Private Sub RbComputer_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RbComputer.CheckedChanged, RbControlPanel.CheckedChanged, RbDesktop.CheckedChanged
+        ' Raised for the button unchecked and the one checked: the list is made once, for the latter.
+        If sender.Checked Then LoadList()
     End Sub
 
     Private Sub BtnBrowse1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBrowse1.Click
