@@ -13,6 +13,7 @@ Imports System.Threading
 Public Module Ui
     Private ReadOnly Jobs As New BlockingCollection(Of Action)
     Private ReadOnly Answers As New Queue(Of String)
+    Private ReadOnly Typed As New Queue(Of String)
     Private UiThread As Thread
     Private Unanswered As String
     Private Waited As Integer
@@ -37,6 +38,7 @@ Public Module Ui
             Jobs.Add(Sub()
                          Unanswered = Nothing
                          Answers.Clear()
+                         Typed.Clear()
                          Dialogs.Clear()
                          Try
                              body()
@@ -60,9 +62,10 @@ Public Module Ui
         Next
     End Sub
 
-    ''' <summary>Answers the next modal window (MessageBox, ShowDialog) by clicking its button with this caption ("OK", "Yes", ...); call it inside OnUi.</summary>
-    Public Sub AnswerNext(ByVal button As String)
+    ''' <summary>Answers the next modal window (MessageBox, ShowDialog, InputBox) by clicking its button with this caption ("OK", "Yes", ...), after typing text into its text box when one is given; call it inside OnUi.</summary>
+    Public Sub AnswerNext(ByVal button As String, Optional ByVal text As String = Nothing)
         Answers.Enqueue(button)
+        Typed.Enqueue(text)
     End Sub
 
     Private Sub AnswerModal(ByVal sender As Object, ByVal e As EventArgs)
@@ -79,6 +82,8 @@ Public Module Ui
             Return
         End If
         Dim answer As String = Answers.Dequeue()
+        Dim typing As String = Typed.Dequeue()
+        If typing IsNot Nothing Then All(dialog).OfType(Of TextBox)().First().Text = typing
         Dim button As Button = All(dialog).OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = answer)
         If button Is Nothing Then Unanswered = dialog.Text & ": " & text & " (no " & answer & " button)" : dialog.DialogResult = DialogResult.Cancel : Return
         Dialogs.Add(dialog.Text & ": " & text)

@@ -75,6 +75,10 @@ Partial Public Class FrmMain
 
     Private Sub BtnSystemRestore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSystemRestore.Click, MenuItem3.Click
         Try
+            ' The update check started at Load may still be running on the same worker.
+            Do While BackgroundWorker1.IsBusy
+                Application.DoEvents()
+            Loop
             BackgroundWorker1.RunWorkerAsync("restorepoint")
         Catch ex As Exception
             MessageBox.Show("Error: " & ex.Message, "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Error)
