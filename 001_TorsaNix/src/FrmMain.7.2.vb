@@ -425,7 +425,9 @@ Partial Public Class FrmMain
         ' 1, or a string holding "no" or "yes". A late-bound comparison of "no" or "yes" with a
         ' number would throw InvalidCastException. Under either kind, a value outside its pair
         ' leaves the box unchanged.
-        If RegKey.GetValueKind("PopupMgr") = Microsoft.Win32.RegistryValueKind.DWord Then
+        If RegKey Is Nothing OrElse RegKey.GetValue("PopupMgr") Is Nothing Then
+            ' A missing key or value leaves the box as it was (GetValueKind would throw).
+        ElseIf RegKey.GetValueKind("PopupMgr") = Microsoft.Win32.RegistryValueKind.DWord Then
             If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Internet Explorer\New Windows", "PopupMgr", Nothing) = 0 Then
                 ChkTurnOffPopupBlocker.CheckState = CheckState.Unchecked
             ElseIf My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Internet Explorer\New Windows", "PopupMgr", Nothing) = 1 Then
