@@ -4,7 +4,7 @@ Imports System.Reflection
 Public Class LoadTests
     ' A new FrmMain (not the shared My.Forms one) so that its Load reads the values seeded here.
     Private Shared Function Opened() As Form
-        Dim frm As Form = Activator.CreateInstance(GetType(TorsaNix.FrmMain))
+        Dim frm As New TorsaNix.FrmMain
         frm.Show()
         Application.DoEvents()
         Return frm
