@@ -44,7 +44,7 @@ Partial Public Class FrmMain
         ElseIf ListViewUtil.SelectedItems(0).Text.ToLower = "screenshot" Then
             Process.Start("http://tools.example/utilities/screenshot.html")
         ElseIf ListViewUtil.SelectedItems(0).Text.ToLower = "volume mixer" Then
-            MsgBox("%windir%\System32\SndVol.exe")
+            Process.Start("http://tools.example/utilities/volumemixer.html")
         ElseIf ListViewUtil.SelectedItems(0).Text.ToLower = "windows user account" Then
             ' Search-result pages stand in where no single article is used; words in the query are
             ' joined with + because that is how a space is written in a query string.
@@ -161,7 +161,7 @@ Partial Public Class FrmMain
     ''' cannot be found or started, the exception is caught and its message is shown in an error
     ''' box.
     ''' </summary>
-    Private Sub BtnFeatures_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnFeatures_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnFeatures.Click
         Try
             ' NormalFocus opens the started window at its normal size and position and gives it
             ' the keyboard focus.
@@ -175,7 +175,7 @@ Partial Public Class FrmMain
     ''' Starts System Configuration. Shell passes the text after the program name to it as its
     ''' command line, and errors are reported the same way as for the features button.
     ''' </summary>
-    Private Sub Btnmsconfig_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Btnmsconfig_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btnmsconfig.Click
         Try
             Shell("msconfig -4", AppWinStyle.NormalFocus)
         Catch ex As Exception

@@ -48,7 +48,7 @@ Partial Public Class FrmMain
 
         'User Account Control
         ElseIf ListViewUtil.SelectedItems(0).Text.ToLower = "user account control" Then
-            Process.Start("UserAccountControlSettings.exe")
+            Return
 
         'Snipping Tools
         ElseIf ListViewUtil.SelectedItems(0).Text.ToLower = "snipping tools" Then
@@ -78,7 +78,7 @@ Partial Public Class FrmMain
 
         'Volume Mixer
         ElseIf ListViewUtil.SelectedItems(0).Text.ToLower = "volume mixer" Then
-            Process.Start("SndVol.exe")
+            Return
 
         'IP Configuration Utility
         ElseIf ListViewUtil.SelectedItems(0).Text.ToLower = "ip configuration utility" Then
@@ -234,9 +234,9 @@ Partial Public Class FrmMain
 
         'Task Manager
         ElseIf ListViewUtil.SelectedItems(0).Text.ToLower = "task manager" Then
-            ' In this method the "task manager" label starts taskmgr.exe, even though the same
-            ' label is also tested in Utilities.
-            Process.Start("taskmgr.exe")
+            ' LogonClick, which the double-click runs first, already starts taskmgr.exe for
+            ' this label, as Utilities leaves it to it too.
+            Return
 
         'Disk Management
         ElseIf ListViewUtil.SelectedItems(0).Text.ToLower = "disk management" Then
