@@ -23,7 +23,7 @@ Partial Public Class FrmMain
     ''' Registry branches delete or rewrite a DefaultIcon entry. Folder branches pass a Desktop.ini
     ''' path and a keyword to RestoreDesktopIni.
     ''' </summary>
-    Private Sub BtnIcondefault1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs, Optional ByVal Restore2 As Integer = 0)
+    Private Sub BtnIcondefault1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs, Optional ByVal Restore2 As Integer = 0) Handles BtnIcondefault1.Click, BtnIcondefault2.Click, BtnIcondefault3.Click, BtnIcondefault4.Click, BtnIcondefault5.Click, BtnIcondefault6.Click, BtnIcondefault7.Click, BtnIcondefault8.Click, BtnIcondefault9.Click, BtnIcondefault10.Click, BtnIcondefault11.Click, BtnIcondefault12.Click, BtnIcondefault13.Click, BtnIcondefault14.Click, BtnIcondefault15.Click, BtnIcondefault16.Click, BtnIcondefault17.Click, BtnIcondefault18.Click
         Try
             If sender Is BtnIcondefault1 Then
                 ' With a Nothing value name, GetValue reads the key's default value. It returns
