@@ -243,6 +243,7 @@ Partial Public Class FrmMain
             ClearMarks(Me)
             BtnApply.BackColor = Color.FromArgb(224, 224, 224)
             BtnApply.ForeColor = Color.Black
+            BtnApply.Enabled = False
         Catch ex As Exception
             MessageBox.Show("Error: " & ex.Message, "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
