@@ -96,6 +96,8 @@ Partial Public Class FrmMain
                 ExportSettings(SaveFileDg.FileName, "HKEY_CLASSES_ROOT\*\shell")
             ElseIf LCase(LstContextMenu.Tag) = "drive" Then
                 ExportSettings(SaveFileDg.FileName, "HKEY_CLASSES_ROOT\Drive\shell")
+            ElseIf LCase(LstContextMenu.Tag) = "individual" Then
+                ExportSettings(SaveFileDg.FileName, "HKEY_CLASSES_ROOT\" & Registry.GetValue("HKEY_CLASSES_ROOT\" & CbFileType2.Text, Nothing, Nothing) & "\shell")
             ElseIf LCase(LstContextMenu.Tag) = "openwith" Then
                 ExportSettings(SaveFileDg.FileName, OpenWith(LstContextMenu.SelectedIndex))
             End If
