@@ -130,10 +130,14 @@ Partial Public Class FrmMain
                 Location = "drive"
                 StrKey = "HKEY_CLASSES_ROOT\Drive\shell"
             End If
-            ' Unmarks all eight buttons and enables the entry fields the way the file-type list
-            ' does, then marks the pressed one.
-            CbFileType2_SelectedIndexChanged(sender, System.EventArgs.Empty)
-            CType(sender, Button).ForeColor = Color.Red
+            ' Enables the entry fields as the file-type list does and marks the pressed button.
+            BtnAddContext.Visible = True
+            For Each Ctl As Control In New Control() {TxtAddEntry, TxtCommand, TxtContextMenuIcon, BtnBrowseContext, BtnCMIconBrowse}
+                Ctl.Enabled = True
+            Next
+            For Each Btn As Button In New Button() {BtnContextComp, BtnContextInternet, BtnContextCP, BtnContextDesktop, BtnContextNetwork, BtnContextStartMenu, BtnContextExplorerAllfiles, BtnContextDisk}
+                Btn.ForeColor = If(Btn Is sender, Color.Red, Color.Black)
+            Next
             BtnOpenWith.Visible = False
             lblButton.Text = CType(sender, Button).Text
             lblSettings.Text = StrKey
