@@ -20,6 +20,27 @@ Public Class TipsTabTests
     End Sub
 
     <Fact>
+    Public Sub ResetToWindowsDefaultWritesTheUncheckedValuesOfTickedTweaks()
+        Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Desktop", "PaintDesktopVersion", 1)
+        Registry.SetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "HideDrivesWithNoMedia", 1)
+        OnUi(Sub()
+                 Using frm As New FrmMain()
+                     frm.Show()
+                     Assert.True(frm.ChkVistaBuild.Checked)
+                     frm.TabCtl.SelectedTab = frm.TabAbout
+                     AnswerNext("No")
+                     frm.BtnResetAll.PerformClick()
+                     Assert.Equal(1, Registry.GetValue("HKEY_CURRENT_USER\Control Panel\Desktop", "PaintDesktopVersion", Nothing))
+                     AnswerNext("Yes")
+                     frm.BtnResetAll.PerformClick()
+                     Assert.False(frm.ChkVistaBuild.Checked)
+                 End Using
+             End Sub)
+        Assert.Equal(0, Registry.GetValue("HKEY_CURRENT_USER\Control Panel\Desktop", "PaintDesktopVersion", Nothing))
+        Assert.Equal(0, Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "HideDrivesWithNoMedia", Nothing))
+    End Sub
+
+    <Fact>
     Public Sub EaseOfAccessStartsTheProgramUntilRestored()
         OnUi(Sub()
                  Using frm As New FrmMain()

@@ -59,6 +59,26 @@ Partial Public Class FrmMain
         End Try
     End Sub
 
+    ''' <summary>
+    ''' "Restore to Windows Default": unticks every ticked tweak and applies it, after a Yes/No. The
+    ''' program's own boxes (My Tweaker, speech, all users) are left as they are.
+    ''' </summary>
+    Private Sub BtnResetAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnResetAll.Click, MenuItem2.Click
+        If MessageBox.Show("This will restore all settings to Windows default. Do you want to continue?", "WinBubble", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then Exit Sub
+        UncheckTweaks(Me)
+        BtnApply_Click(BtnApply, System.EventArgs.Empty)
+    End Sub
+
+    Private Sub UncheckTweaks(ByVal Parent As Control)
+        For Each Ctrl As Control In Parent.Controls
+            If TypeOf Ctrl Is CheckBox AndAlso CType(Ctrl, CheckBox).Checked AndAlso Not Ctrl.Name.StartsWith("ChkMyTweaker") AndAlso Ctrl IsNot ChkSpeech AndAlso Ctrl IsNot ChkUser Then
+                CType(Ctrl, CheckBox).Checked = False
+                Ctrl.Tag = "click"
+            End If
+            UncheckTweaks(Ctrl)
+        Next
+    End Sub
+
     Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
         Me.Close()
     End Sub
