@@ -75,21 +75,17 @@ Partial Public Class FrmMain
 
 #Region " Optimize and Security launch buttons "
     ''' <summary>
-    ''' "Aero Off": stops the Desktop Window Manager Session Manager service (UxSms), which turns
-    ''' the glass effect off until the service starts again ("ON" or the next start of Windows).
+    ''' Each launch button starts the Windows program or Control Panel page its caption names. "Aero
+    ''' Off" stops the Desktop Window Manager Session Manager service (UxSms), which turns the glass
+    ''' effect off until "ON" (or the next start of Windows) starts it again.
     ''' </summary>
-    Private Sub BtnAeroOff_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAeroOff.Click, BtnAeroOff2.Click
+    Private Sub BtnAeroOff_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAeroOff.Click, BtnAeroOff2.Click, BtnRestore1.Click, BtnRestore2.Click, ButtonDefaultPrograms.Click, ButtonProgramsAndFeatures.Click, btnPerformanceOptions.Click, ButtonSeeIndexing.Click, BtnMMC.Click, BtnUAClauncher.Click
+        Dim Buttons() As Object = {BtnAeroOff, BtnAeroOff2, BtnRestore1, BtnRestore2, ButtonDefaultPrograms, ButtonProgramsAndFeatures, btnPerformanceOptions, ButtonSeeIndexing, BtnMMC, BtnUAClauncher}
+        Dim Programs() As String = {"net.exe", "net.exe", "net.exe", "net.exe", "control", "control", "SystemPropertiesPerformance.exe", "control", "DisplaySwitch.exe", "UserAccountControlSettings.exe"}
+        Dim Arguments() As String = {"stop uxsms", "stop uxsms", "start uxsms", "start uxsms", "/name Microsoft.DefaultPrograms /page pageFileAssoc", "appwiz.cpl", "", "/name Microsoft.IndexingOptions", "", ""}
+        Dim i As Integer = Array.IndexOf(Buttons, sender)
         Try
-            Process.Start("net.exe", "stop uxsms")
-        Catch ex As Exception
-            MessageBox.Show("Error: " & ex.Message, "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        End Try
-    End Sub
-
-    ''' <summary>"ON": starts the service again that "Aero Off" stopped.</summary>
-    Private Sub BtnRestore1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnRestore1.Click, BtnRestore2.Click
-        Try
-            Process.Start("net.exe", "start uxsms")
+            Process.Start(Programs(i), Arguments(i))
         Catch ex As Exception
             MessageBox.Show("Error: " & ex.Message, "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -114,59 +110,6 @@ Partial Public Class FrmMain
         End Try
     End Sub
 
-    ''' <summary>"Change the Default File Associations": the Default Programs page for file types.</summary>
-    Private Sub ButtonDefaultPrograms_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonDefaultPrograms.Click
-        Try
-            Process.Start("control", "/name Microsoft.DefaultPrograms /page pageFileAssoc")
-        Catch ex As Exception
-            MessageBox.Show("Error: " & ex.Message, "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        End Try
-    End Sub
-
-    ''' <summary>"Uninstall Excess Programs and Features": the Programs and Features page.</summary>
-    Private Sub ButtonProgramsAndFeatures_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonProgramsAndFeatures.Click
-        Try
-            Process.Start("control", "appwiz.cpl")
-        Catch ex As Exception
-            MessageBox.Show("Error: " & ex.Message, "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        End Try
-    End Sub
-
-    ''' <summary>"Detailed Performance Options": the Performance Options dialog (visual effects, virtual memory).</summary>
-    Private Sub btnPerformanceOptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPerformanceOptions.Click
-        Try
-            Process.Start("SystemPropertiesPerformance.exe")
-        Catch ex As Exception
-            MessageBox.Show("Error: " & ex.Message, "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        End Try
-    End Sub
-
-    ''' <summary>"See Indexing Options": the Indexing Options page.</summary>
-    Private Sub ButtonSeeIndexing_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSeeIndexing.Click
-        Try
-            Process.Start("control", "/name Microsoft.IndexingOptions")
-        Catch ex As Exception
-            MessageBox.Show("Error: " & ex.Message, "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        End Try
-    End Sub
-
-    ''' <summary>"Enable / Disable Multiple Monitor Configuration": the display switch (this screen only, duplicate, extend).</summary>
-    Private Sub BtnMMC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnMMC.Click
-        Try
-            Process.Start("DisplaySwitch.exe")
-        Catch ex As Exception
-            MessageBox.Show("Error: " & ex.Message, "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        End Try
-    End Sub
-
-    ''' <summary>"Change UAC levels": the User Account Control Settings slider.</summary>
-    Private Sub BtnUAClauncher_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUAClauncher.Click
-        Try
-            Process.Start("UserAccountControlSettings.exe")
-        Catch ex As Exception
-            MessageBox.Show("Error: " & ex.Message, "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        End Try
-    End Sub
 #End Region
 
 End Class
