@@ -1,9 +1,5 @@
 Imports System.IO
 Imports System.Reflection
-Imports System.Windows.Forms
-Imports Microsoft.Win32
-Imports TorsaNix
-Imports Xunit
 
 Public Class DesktopTabTests
     ' The folder the handlers open files from: the build output, beside TorsaNix.exe.

@@ -1,4 +1,3 @@
-Imports System.Drawing
 Imports System.Reflection
 
 Public Class LoadTests

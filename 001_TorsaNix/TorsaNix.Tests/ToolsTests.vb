@@ -1,6 +1,5 @@
 Imports System.IO
 Imports System.Reflection
-Imports TorsaNix
 
 Public Class ToolsTests
     Private Const Background As String = "HKEY_CLASSES_ROOT\Directory\Background\shell\tools test"

@@ -1,6 +1,4 @@
 Imports System.Reflection
-Imports TorsaNix
-Imports Xunit
 
 Public Class UtilitiesTests
     ' Shows the button's tab (PerformClick needs it on Mono) and clicks the button.
