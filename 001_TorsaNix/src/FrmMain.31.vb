@@ -36,7 +36,7 @@ Partial Public Class FrmMain
     Private Sub BtnBrowseDW_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBrowseDW.Click
         If SelectDir.ShowDialog = Windows.Forms.DialogResult.OK Then
             TxtBrowseDW.Text = SelectDir.SelectedPath
-            MarkBrowseDW()
+            ChkAeroOff_Click(TxtBrowseDW, e)
         End If
     End Sub
 
@@ -50,15 +50,8 @@ Partial Public Class FrmMain
             TxtBrowseDW.BackColor = SystemColors.Window
             TxtBrowseDW.Tag = ""
         Else
-            MarkBrowseDW()
+            ChkAeroOff_Click(TxtBrowseDW, e)
         End If
-    End Sub
-
-    Private Sub MarkBrowseDW()
-        TxtBrowseDW.BackColor = Color.Yellow
-        TxtBrowseDW.Tag = "click"
-        BtnApply.BackColor = Color.Yellow
-        BtnApply.ForeColor = Color.Red
     End Sub
 
 End Class
