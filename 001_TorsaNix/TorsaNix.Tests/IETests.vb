@@ -34,16 +34,20 @@ Public Class IETests
     End Sub
 
     <Fact>
-    Public Sub BrowseSetsTheDownloadFolderPending()
+    Public Sub BrowseSetsTheDownloadFolderPendingAndApplyWritesIt()
         Dim folder = IO.Directory.CreateDirectory(IO.Path.Combine(Environment.GetEnvironmentVariable("HOME"), "Downloads2")).FullName
         OnUi(Sub()
-                 Dim frm = DefaultForm(Of FrmMain)()
+                 Dim frm As New FrmMain
+                 frm.Show()
                  frm.SelectDir.SelectedPath = folder
                  AnswerNext("OK")
                  Click(frm, "BtnBrowseDW")
                  Assert.Equal(folder, frm.TxtBrowseDW.Text)
                  Assert.Equal("click", frm.TxtBrowseDW.Tag)
                  Assert.Equal(Color.Yellow, frm.BtnApply.BackColor)
+                 frm.BtnApply.PerformClick()
+                 frm.Close()
+                 Assert.Equal(folder, Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Internet Explorer", "Download Directory", Nothing))
              End Sub)
     End Sub
 End Class
