@@ -22,6 +22,7 @@ Partial Public Class FrmMain
         ReadOEMInfo()
         ReadUserInfo()
         LoadMyTweaker()
+        LoadTypeurls()
         ' Drive names as the system gives them ("C:\" on Windows); the handlers use the letter.
         For Each Drive As IO.DriveInfo In IO.DriveInfo.GetDrives
             CbDriveIcon.Items.Add(Drive.Name)
