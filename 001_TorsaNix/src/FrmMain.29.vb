@@ -303,7 +303,7 @@ Partial Public Class FrmMain
                 End If
                 PicShortcutIcon.Tag = OpenFileDg.FileName
             Else
-                PicShortcutIcon.Tag = AppDomain.CurrentDomain.BaseDirectory & "Shortcut Icons\" & CbShortCut.Text & ".ico"
+                PicShortcutIcon.Tag = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Shortcut Icons\" & CbShortCut.Text & ".ico")
             End If
             PicShortcutIcon.Image = New Icon(PicShortcutIcon.Tag.ToString, 48, 48).ToBitmap
         Catch ex As Exception
