@@ -21,17 +21,19 @@ Public Class DesktopTabTests
     <Fact>
     Public Sub EverySwatchOpensAPresetOfItsColour()
         Dim presets As New List(Of String)
-        Using frm As New FrmMain()
-            For Each swatch As Button In frm.Panel22.Controls
-                Dim preset = PresetOf(swatch)
-                presets.Add(preset)
-                Dim text = File.ReadAllText(Path.Combine(OutDir, preset.Replace("\", Path.DirectorySeparatorChar)))
-                Dim c = swatch.BackColor
-                ' AccentColor is stored as ABGR, ColorizationColor as ARGB.
-                Assert.Contains(String.Format("""AccentColor""=dword:ff{0:x2}{1:x2}{2:x2}", c.B, c.G, c.R), text)
-                Assert.Contains(String.Format("""ColorizationColor""=dword:ff{0:x2}{1:x2}{2:x2}", c.R, c.G, c.B), text)
-            Next
-        End Using
+        OnUi(Sub()
+                 Using frm As New FrmMain()
+                     For Each swatch As Button In frm.Panel22.Controls
+                         Dim preset = PresetOf(swatch)
+                         presets.Add(preset)
+                         Dim text = File.ReadAllText(Path.Combine(OutDir, preset.Replace("\", Path.DirectorySeparatorChar)))
+                         Dim c = swatch.BackColor
+                         ' AccentColor is stored as ABGR, ColorizationColor as ARGB.
+                         Assert.Contains(String.Format("""AccentColor""=dword:ff{0:x2}{1:x2}{2:x2}", c.B, c.G, c.R), text)
+                         Assert.Contains(String.Format("""ColorizationColor""=dword:ff{0:x2}{1:x2}{2:x2}", c.R, c.G, c.B), text)
+                     Next
+                 End Using
+             End Sub)
         Assert.Equal(48, presets.Distinct().Count())
     End Sub
 
@@ -50,14 +52,16 @@ Public Class DesktopTabTests
     Public Sub XRemovesTheControlPanelMenuFromBothTabs()
         ' The key control_panel.reg adds first: its cascading menu.
         Dim key = File.ReadAllLines(Path.Combine(OutDir, "tools", "control_panel.reg"))(2).Trim("["c, "]"c).Replace("HKEY_CLASSES_ROOT\", "")
-        Using frm As New FrmMain()
-            frm.Show()
-            For Each x In {Tuple.Create(frm.TabPageDesktop, frm.Button68), Tuple.Create(frm.TabPgCustomize, frm.ButtonRestoreDesktop1)}
-                Registry.ClassesRoot.CreateSubKey(key & "\shell\01ControlPanel\command").Close()
-                frm.TabCtl.SelectedTab = x.Item1
-                x.Item2.PerformClick()
-                Assert.Null(Registry.ClassesRoot.OpenSubKey(key))
-            Next
-        End Using
+        OnUi(Sub()
+                 Using frm As New FrmMain()
+                     frm.Show()
+                     For Each x In {Tuple.Create(frm.TabPageDesktop, frm.Button68), Tuple.Create(frm.TabPgCustomize, frm.ButtonRestoreDesktop1)}
+                         Registry.ClassesRoot.CreateSubKey(key & "\shell\01ControlPanel\command").Close()
+                         frm.TabCtl.SelectedTab = x.Item1
+                         x.Item2.PerformClick()
+                         Assert.Null(Registry.ClassesRoot.OpenSubKey(key))
+                     Next
+                 End Using
+             End Sub)
     End Sub
 End Class
