@@ -44,7 +44,7 @@ Partial Public Class FrmMain
         ElseIf ListViewUtil.SelectedItems(0).Text.ToLower = "screenshot" Then
             Process.Start("http://tools.example/utilities/screenshot.html")
         ElseIf ListViewUtil.SelectedItems(0).Text.ToLower = "volume mixer" Then
-            Process.Start("http://tools.example/utilities/volumemixer.html")
+            Process.Start("http://tweaks.example/utilities/volumemixer.html")
         ElseIf ListViewUtil.SelectedItems(0).Text.ToLower = "windows user account" Then
             ' Search-result pages stand in where no single article is used; words in the query are
             ' joined with + because that is how a space is written in a query string.
