@@ -36,6 +36,23 @@ Public Class SpecificTests
     End Sub
 
     <Fact>
+    Public Sub CommandPromptColourOpensOnAFreshRegistryAndSetsTheDefaultColour()
+        Registry.CurrentUser.DeleteSubKeyTree("Software\Microsoft\Command Processor", False)
+        OnSpecificTab(Sub(frm)
+                          frm.btncmdColor.PerformClick()
+                          Dim colours As Form = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.Name = "frmCommandPromptColor")
+                          Assert.False(frm.IsDisposed)
+                          Ctl(Of ComboBox)(colours, "ComboBox1").SelectedIndex = 1
+                          Ctl(Of ComboBox)(colours, "ComboBox2").SelectedIndex = 14
+                          StubLog()
+                          Ctl(Of Button)(colours, "BtnSet").PerformClick()
+                          colours.Close()
+                          Assert.Equal(&H1E, Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Command Processor", "DefaultColor", Nothing))
+                          Assert.Equal({"cmd.exe"}, StubLog())
+                      End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ToolButtonKeepsStartsAndResetFreesItsProgram()
         ClearKey("HKEY_LOCAL_MACHINE\SOFTWARE\TorsaNix\WinBubbles\MyTools")
         Dim calc As String = Environment.GetEnvironmentVariable("PATH").Split(":"c)(0) & "/calc.exe"
