@@ -49,14 +49,6 @@ Partial Public Class FrmMain
         End Try
     End Sub
 
-    Private Sub BtnAuroraWinSat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAuroraWinSat.Click
-        Try
-            Process.Start("winsat.exe", "aurora")
-        Catch ex As Exception
-            MessageBox.Show("Error: " & ex.Message, "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        End Try
-    End Sub
-
     ''' <summary>
     ''' Forgets the view (icon size, sort, columns) Explorer keeps for every folder, so all folders
     ''' open in their default view again.
@@ -253,31 +245,6 @@ Partial Public Class FrmMain
                 Key.Close()
             End If
             BtnView4.Enabled = True
-        Catch ex As Exception
-            MessageBox.Show("Error: " & ex.Message, "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        End Try
-    End Sub
-
-    ''' <summary>Runs the screensaver full screen (/s), a program of Windows.</summary>
-    Private Sub BtnView1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnView1.Click, BtnView2.Click, BtnView3.Click, BtnView4.Click
-        Try
-            If sender Is BtnView1 Then
-                Process.Start("Bubbles.scr", "/s")
-            ElseIf sender Is BtnView2 Then
-                Process.Start("Ribbons.scr", "/s")
-            ElseIf sender Is BtnView3 Then
-                Process.Start("Mystify.scr", "/s")
-            Else
-                Process.Start("Aurora.scr", "/s")
-            End If
-        Catch ex As Exception
-            MessageBox.Show("Error: " & ex.Message, "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        End Try
-    End Sub
-
-    Private Sub PictureBoxControlPanel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBoxControlPanel.Click
-        Try
-            Process.Start("control", "desk.cpl,,@screensaver")
         Catch ex As Exception
             MessageBox.Show("Error: " & ex.Message, "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try

@@ -75,14 +75,16 @@ Partial Public Class FrmMain
 
 #Region " Optimize and Security launch buttons "
     ''' <summary>
-    ''' Each launch button starts the Windows program or Control Panel page its caption names. "Aero
-    ''' Off" stops the Desktop Window Manager Session Manager service (UxSms), which turns the glass
-    ''' effect off until "ON" (or the next start of Windows) starts it again.
+    ''' Each launch button (Optimize, Security, and the Specific tab's WinSAT, screensaver views and
+    ''' Control Panel picture) starts the Windows program or Control Panel page its caption names.
+    ''' "Aero Off" stops the Desktop Window Manager Session Manager service (UxSms), which turns the
+    ''' glass effect off until "ON" (or the next start of Windows) starts it again; a screensaver
+    ''' runs full screen with /s.
     ''' </summary>
-    Private Sub BtnAeroOff_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAeroOff.Click, BtnAeroOff2.Click, BtnRestore1.Click, BtnRestore2.Click, ButtonDefaultPrograms.Click, ButtonProgramsAndFeatures.Click, btnPerformanceOptions.Click, ButtonSeeIndexing.Click, BtnMMC.Click, BtnUAClauncher.Click
-        Dim Buttons() As Object = {BtnAeroOff, BtnAeroOff2, BtnRestore1, BtnRestore2, ButtonDefaultPrograms, ButtonProgramsAndFeatures, btnPerformanceOptions, ButtonSeeIndexing, BtnMMC, BtnUAClauncher}
-        Dim Programs() As String = {"net.exe", "net.exe", "net.exe", "net.exe", "control", "control", "SystemPropertiesPerformance.exe", "control", "DisplaySwitch.exe", "UserAccountControlSettings.exe"}
-        Dim Arguments() As String = {"stop uxsms", "stop uxsms", "start uxsms", "start uxsms", "/name Microsoft.DefaultPrograms /page pageFileAssoc", "appwiz.cpl", "", "/name Microsoft.IndexingOptions", "", ""}
+    Private Sub BtnAeroOff_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAeroOff.Click, BtnAeroOff2.Click, BtnRestore1.Click, BtnRestore2.Click, ButtonDefaultPrograms.Click, ButtonProgramsAndFeatures.Click, btnPerformanceOptions.Click, ButtonSeeIndexing.Click, BtnMMC.Click, BtnUAClauncher.Click, BtnAuroraWinSat.Click, BtnView1.Click, BtnView2.Click, BtnView3.Click, BtnView4.Click, PictureBoxControlPanel.Click
+        Dim Buttons() As Object = {BtnAeroOff, BtnAeroOff2, BtnRestore1, BtnRestore2, ButtonDefaultPrograms, ButtonProgramsAndFeatures, btnPerformanceOptions, ButtonSeeIndexing, BtnMMC, BtnUAClauncher, BtnAuroraWinSat, BtnView1, BtnView2, BtnView3, BtnView4, PictureBoxControlPanel}
+        Dim Programs() As String = {"net.exe", "net.exe", "net.exe", "net.exe", "control", "control", "SystemPropertiesPerformance.exe", "control", "DisplaySwitch.exe", "UserAccountControlSettings.exe", "winsat.exe", "Bubbles.scr", "Ribbons.scr", "Mystify.scr", "Aurora.scr", "control"}
+        Dim Arguments() As String = {"stop uxsms", "stop uxsms", "start uxsms", "start uxsms", "/name Microsoft.DefaultPrograms /page pageFileAssoc", "appwiz.cpl", "", "/name Microsoft.IndexingOptions", "", "", "aurora", "/s", "/s", "/s", "/s", "desk.cpl,,@screensaver"}
         Dim i As Integer = Array.IndexOf(Buttons, sender)
         Try
             Process.Start(Programs(i), Arguments(i))
