@@ -55,16 +55,18 @@ Public Class ApplyTests
     End Sub
 
     <Fact>
-    Public Sub Removing_the_New_menu_deletes_its_handler_and_hidden_drives_are_kept()
+    Public Sub Removing_the_New_menu_and_the_shortcut_arrow_writes_their_keys_and_hidden_drives_are_kept()
         Registry.SetValue(NewMenu, "", "{D969A300-E7FF-11d0-A93B-00A0C90F2719}")
         OnUi(Sub()
                  Dim frm As Form = Opened()
                  Assert.False(Ctl(Of CheckBox)(frm, "ChkRemoveNew").Checked)
                  Click(frm, "ChkRemoveNew")
                  Click(frm, "ChkDisableA")
+                 Click(frm, "ChkRemoveArrow")
                  Apply(frm)
                  frm.Close()
                  Assert.Null(Registry.GetValue(NewMenu, "", Nothing))
+                 Assert.EndsWith("No Arrow.ico,0", Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\explorer\Shell Icons", "29", ""))
 
                  frm = Opened()
                  Assert.True(Ctl(Of CheckBox)(frm, "ChkRemoveNew").Checked)

@@ -229,6 +229,8 @@ Partial Public Class FrmMain
             'Computer icon right-click items, under the key the right-click menu editor lists
             ApplyCompMenu(ChkWinbubble, "WinBubble", """" & Application.ExecutablePath & """")
             ApplyCompMenu(ChkRecycle, "Disk Clean-up", "cleanmgr.exe")
+            ' The shortcut arrow: the Specific tab's "No Arrow" overlay (Shell Icons 29), or Windows' own.
+            ApplyCheck(ChkRemoveArrow, ShellIconsKey, "29", IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Shortcut Icons\No Arrow.ico") & ",0", Nothing)
 
             'OEM and owner information
             ApplyText(TxtManufacturer, Oem, "Manufacturer")
