@@ -229,6 +229,9 @@ Partial Public Class FrmMain
             'Computer icon right-click items, under the key the right-click menu editor lists
             ApplyCompMenu(ChkWinbubble, "WinBubble", """" & Application.ExecutablePath & """")
             ApplyCompMenu(ChkRecycle, "Disk Clean-up", "cleanmgr.exe")
+            ' The commands of the Optimize tab's "Aero Off" and "ON" buttons.
+            ApplyCompMenu(ChkAeroOff, "Turn OFF Aero", "net.exe stop uxsms")
+            ApplyCompMenu(ChkAeroOn, "Turn On Aero", "net.exe start uxsms")
             ' The shortcut arrow: the Specific tab's "No Arrow" overlay (Shell Icons 29), or Windows' own.
             ApplyCheck(ChkRemoveArrow, ShellIconsKey, "29", IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Shortcut Icons\No Arrow.ico") & ",0", Nothing)
 
