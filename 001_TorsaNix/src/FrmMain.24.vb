@@ -184,8 +184,7 @@ Partial Public Class FrmMain
                     If MyValueName = "(Default)" Then MyValueName = Nothing
                     If Not Boxes(i - 1).Checked And My.Computer.Registry.GetValue(MyTweakerKey, "Unchecked" & i, Nothing) = "delete" Then
                         MyValueName = My.Computer.Registry.GetValue(MyTweakerKey, "Data" & i, Nothing)
-                        Dim RegKey As RegistryKey = OpenFullKey(My.Computer.Registry.GetValue(MyTweakerKey, "RegKey" & i, Nothing), True)
-                        If RegKey IsNot Nothing Then RegKey.DeleteValue(If(MyValueName = "(Default)", "", MyValueName), False)
+                        SetOrDelete(My.Computer.Registry.GetValue(MyTweakerKey, "RegKey" & i, Nothing), If(MyValueName = "(Default)", Nothing, MyValueName), Nothing)
                     ElseIf My.Computer.Registry.GetValue(MyTweakerKey, "ValueType" & Suffix & i, Nothing) = "DWORD" Then
                         My.Computer.Registry.SetValue(MySubKey, MyValueName, CInt(Val(MyValueData)), RegistryValueKind.DWord)
                     Else

@@ -35,7 +35,7 @@ Partial Public Class FrmMain
             If Trim(TxtContextMenuIcon.Text) <> "" Then
                 My.Computer.Registry.SetValue(Entry, "icon", TxtContextMenuIcon.Text)
             Else
-                OpenFullKey(Entry, True).DeleteValue("icon", False)
+                SetOrDelete(Entry, "icon", Nothing)
             End If
             If Location Is Nothing Then
                 CbFileType2_SelectedIndexChanged(CbFileType2, System.EventArgs.Empty)

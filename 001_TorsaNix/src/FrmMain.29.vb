@@ -285,10 +285,7 @@ Partial Public Class FrmMain
     Private Sub BtnSet4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSet4.Click
         Try
             If CbShortCut.Text = "Default" Then
-                If My.Computer.Registry.GetValue(ShellIconsKey, "29", Nothing) IsNot Nothing Then
-                    Dim regkey As RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\explorer\Shell Icons", True)
-                    regkey.DeleteValue("29", False)
-                End If
+                SetOrDelete(ShellIconsKey, "29", Nothing)
             Else
                 My.Computer.Registry.SetValue(ShellIconsKey, "29", PicShortcutIcon.Tag & ",0")
             End If

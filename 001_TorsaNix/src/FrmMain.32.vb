@@ -52,7 +52,7 @@ Partial Public Class FrmMain
     Private Sub BtnRemovePassword_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnRemovePassword.Click
         Try
             If My.Computer.Registry.GetValue(PasswordKey, "Password", Nothing) Is Nothing Or Not AskPassword("Enter the password:") Then Exit Sub
-            OpenFullKey(PasswordKey, True).DeleteValue("Password", False)
+            SetOrDelete(PasswordKey, "Password", Nothing)
             MessageBox.Show("The password has been removed.", "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
             MessageBox.Show("Error: " & ex.Message, "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -114,8 +114,8 @@ Partial Public Class FrmMain
         Try
             If sender Is Button18 Then
                 My.Computer.Registry.SetValue(UtilmanKey, "Debugger", """" & Application.ExecutablePath & """", RegistryValueKind.String)
-            ElseIf OpenFullKey(UtilmanKey, True) IsNot Nothing Then
-                OpenFullKey(UtilmanKey, True).DeleteValue("Debugger", False)
+            Else
+                SetOrDelete(UtilmanKey, "Debugger", Nothing)
             End If
             MessageBox.Show("Done.", "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
