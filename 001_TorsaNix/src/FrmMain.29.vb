@@ -200,6 +200,11 @@ Partial Public Class FrmMain
         End Try
     End Sub
 
+    ''' <summary>The screensavers keep their float settings as the bits of a DWORD.</summary>
+    Private Shared Function FloatBits(ByVal Value As Single) As Integer
+        Return BitConverter.ToInt32(BitConverter.GetBytes(Value), 0)
+    End Function
+
     ''' <summary>Number of ribbons, and their width as a float kept as DWORD bits.</summary>
     Private Sub BtnSet2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSet2.Click
         Try
@@ -207,7 +212,7 @@ Partial Public Class FrmMain
                 My.Computer.Registry.CurrentUser.DeleteSubKeyTree(ScreensaversKey & "Ribbons", False)
             Else
                 My.Computer.Registry.SetValue("HKEY_CURRENT_USER\" & ScreensaversKey & "Ribbons", "NumRibbons", CInt(Val(TxtNumRibbons.Text)), RegistryValueKind.DWord)
-                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\" & ScreensaversKey & "Ribbons", "RibbonWidth", BitConverter.ToInt32(BitConverter.GetBytes(CSng(Val(TxtRibbonWidth.Text))), 0), RegistryValueKind.DWord)
+                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\" & ScreensaversKey & "Ribbons", "RibbonWidth", FloatBits(Val(TxtRibbonWidth.Text)), RegistryValueKind.DWord)
             End If
             BtnView2.Enabled = True
         Catch ex As Exception
@@ -239,9 +244,9 @@ Partial Public Class FrmMain
             Else
                 Dim Preset() As Single = If(CbAurora.Text = "Set 1", {0.8F, 1.0F, 0.8F}, {0.3F, 0.5F, 0.2F})
                 Dim Key As RegistryKey = My.Computer.Registry.CurrentUser.CreateSubKey(ScreensaversKey & "Aurora")
-                Key.SetValue("Amplitude", BitConverter.ToInt32(BitConverter.GetBytes(Preset(0)), 0), RegistryValueKind.DWord)
-                Key.SetValue("Brightness", BitConverter.ToInt32(BitConverter.GetBytes(Preset(1)), 0), RegistryValueKind.DWord)
-                Key.SetValue("Speed", BitConverter.ToInt32(BitConverter.GetBytes(Preset(2)), 0), RegistryValueKind.DWord)
+                Key.SetValue("Amplitude", FloatBits(Preset(0)), RegistryValueKind.DWord)
+                Key.SetValue("Brightness", FloatBits(Preset(1)), RegistryValueKind.DWord)
+                Key.SetValue("Speed", FloatBits(Preset(2)), RegistryValueKind.DWord)
                 Key.Close()
             End If
             BtnView4.Enabled = True
