@@ -1,7 +1,8 @@
 ' STAND-IN, not the program's own code: shell32, kernel32, gdi32 and wininet don't exist off
 ' Windows, so the build takes this module instead of src/NativeMethods.vb there. Same names and
 ' signatures; the work is done in managed code where it can be (icons, drive types, network
-' state); the screen-copy calls are a plain stand-in that yields a blank picture of screen size.
+' state); the screen-copy calls are a plain stand-in that yields a blank picture of screen size,
+' and the Recycle Bin icon refresh does nothing.
 Imports System.IO
 Imports System.Runtime.InteropServices
 
@@ -88,6 +89,11 @@ Module NativeMethods
 
     Public Function DeleteObject(ByVal hObject As Integer) As Integer
         Return 1
+    End Function
+
+    ''' <summary>There is no shell Recycle Bin icon to refresh off Windows: nothing to do; 0 (S_OK) as the real call returns.</summary>
+    Public Function SHUpdateRecycleBinIcon() As Long
+        Return 0
     End Function
 
     ''' <summary>Connected through the LAN (flag 2) when a network interface other than loopback is up.</summary>

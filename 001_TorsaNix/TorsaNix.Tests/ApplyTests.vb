@@ -55,23 +55,29 @@ Public Class ApplyTests
     End Sub
 
     <Fact>
-    Public Sub Removing_the_New_menu_and_the_shortcut_arrow_writes_their_keys_and_hidden_drives_are_kept()
+    Public Sub Removing_the_New_menu_and_the_shortcut_arrow_writes_their_keys_and_hidden_drives_are_kept_and_hidden_by_policy()
         Registry.SetValue(NewMenu, "", "{D969A300-E7FF-11d0-A93B-00A0C90F2719}")
         OnUi(Sub()
                  Dim frm As Form = Opened()
                  Assert.False(Ctl(Of CheckBox)(frm, "ChkRemoveNew").Checked)
                  Click(frm, "ChkRemoveNew")
                  Click(frm, "ChkDisableA")
+                 Click(frm, "ChkDisableC")
                  Click(frm, "ChkRemoveArrow")
                  Apply(frm)
                  frm.Close()
                  Assert.Null(Registry.GetValue(NewMenu, "", Nothing))
+                 Assert.Equal(5, Registry.GetValue(PolExp, "NoDrives", Nothing))
                  Assert.EndsWith("No Arrow.ico,0", Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\explorer\Shell Icons", "29", ""))
 
                  frm = Opened()
                  Assert.True(Ctl(Of CheckBox)(frm, "ChkRemoveNew").Checked)
                  Assert.True(Ctl(Of CheckBox)(frm, "ChkDisableA").Checked)
+                 Click(frm, "ChkDisableA")
+                 Click(frm, "ChkDisableC")
+                 Apply(frm)
                  frm.Close()
+                 Assert.Null(Registry.GetValue(PolExp, "NoDrives", Nothing))
              End Sub)
     End Sub
 End Class

@@ -28,7 +28,7 @@ Public Class LoadTests
     End Sub
 
     <Fact>
-    Public Sub A_change_marks_its_box_and_its_pair_and_a_number_box_refuses_letters()
+    Public Sub A_change_marks_its_box_and_its_pair_typing_or_a_list_pick_marks_a_text_box_and_a_number_box_refuses_letters()
         OnUi(Sub()
                  Dim frm As Form = Opened()
                  Ctl(Of CheckBox)(frm, "ChkPreventAccessDrives").Checked = True
@@ -40,6 +40,10 @@ Public Class LoadTests
                  Dim letter As New KeyPressEventArgs("a"c)
                  GetType(Control).GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Ctl(Of TextBox)(frm, "TxtRecentItems"), {letter})
                  Assert.True(letter.Handled)
+                 GetType(Control).GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Ctl(Of TextBox)(frm, "TxtIETitle"), {New KeyPressEventArgs("t"c)})
+                 GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Ctl(Of ComboBox)(frm, "TxtMenuShowDelay"), {EventArgs.Empty})
+                 Assert.Equal("click", Ctl(Of TextBox)(frm, "TxtIETitle").Tag)
+                 Assert.Equal("click", Ctl(Of ComboBox)(frm, "TxtMenuShowDelay").Tag)
                  frm.Close()
              End Sub)
     End Sub

@@ -20,9 +20,13 @@ Public Class TipsTabTests
     End Sub
 
     <Fact>
-    Public Sub ResetToWindowsDefaultWritesTheUncheckedValuesOfTickedTweaks()
+    Public Sub ResetToWindowsDefaultWritesTheUncheckedValuesOfTickedTweaksAndTicksWindowsDefaults()
+        Const Lua As String = "HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Policies\System"
+        Const Popups As String = "HKEY_CURRENT_USER\Software\Microsoft\Internet Explorer\New Windows"
         Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Desktop", "PaintDesktopVersion", 1)
         Registry.SetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "HideDrivesWithNoMedia", 1)
+        Registry.SetValue(Lua, "EnableLUA", 1)
+        Registry.SetValue(Popups, "PopupMgr", "no")
         OnUi(Sub()
                  Using frm As New FrmMain()
                      frm.Show()
@@ -38,6 +42,8 @@ Public Class TipsTabTests
              End Sub)
         Assert.Equal(0, Registry.GetValue("HKEY_CURRENT_USER\Control Panel\Desktop", "PaintDesktopVersion", Nothing))
         Assert.Equal(0, Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "HideDrivesWithNoMedia", Nothing))
+        Assert.Equal(1, Registry.GetValue(Lua, "EnableLUA", Nothing))
+        Assert.Equal("yes", Registry.GetValue(Popups, "PopupMgr", Nothing))
     End Sub
 
     <Fact>

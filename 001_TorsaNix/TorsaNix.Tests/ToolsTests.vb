@@ -122,7 +122,7 @@ Public Class ToolsTests
     End Sub
 
     <Fact>
-    Public Sub MyTweaker_WritesATickedSlot_AndDeletesItUnticked()
+    Public Sub MyTweaker_WritesATickedSlot_AndDeletesItUnticked_AndResetRevertsOnlyDefinedSlots()
         OnUi(Sub()
                  Const Saved = "HKEY_LOCAL_MACHINE\SOFTWARE\TorsaNix\WinBubbles\MyTweaker"
                  For Each v In {"Opt1=Tools tweak", "RegKey1=HKEY_CURRENT_USER\Software\TorsaNixTools", "Data1=Slot", "DataValue1=1", "ValueType1=DWORD", "Unchecked1=delete"}
@@ -138,7 +138,11 @@ Public Class ToolsTests
                  Tick(frm.ChkMyTweaker1)
                  frm.BtnMyTweaker.PerformClick()
                  Assert.Null(Registry.GetValue("HKEY_CURRENT_USER\Software\TorsaNixTools", "Slot", Nothing))
-                 ClearKey(Saved)
+                 Tick(frm.ChkMyTweaker1)
+                 frm.BtnMyTweaker.PerformClick()
+                 frm.BtnTweakReset.PerformClick()
+                 Assert.Null(Registry.GetValue("HKEY_CURRENT_USER\Software\TorsaNixTools", "Slot", Nothing))
+                 Assert.Empty(Dialogs)
              End Sub)
     End Sub
 End Class

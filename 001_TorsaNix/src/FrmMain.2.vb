@@ -11,12 +11,6 @@ Partial Public Class FrmMain
     Private counter As Integer
 
     ''' <summary>
-    ''' Shell32 entry point, called only after the recycle bin icon values are rewritten so that
-    ''' Explorer redraws the bin; its return value is ignored.
-    ''' </summary>
-    Private Declare Auto Function SHUpdateRecycleBinIcon Lib "shell32.dll" () As Long
-
-    ''' <summary>
     ''' Handles every reset by matching sender against the BtnIcondefaultN buttons. Restore2 = 0
     ''' means a single interactive reset, which shows messages and calls OpenIcon at the end. Any
     ''' other value, as passed by IconRestore2, suppresses most messages and skips OpenIcon.

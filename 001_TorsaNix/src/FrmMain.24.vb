@@ -176,7 +176,7 @@ Partial Public Class FrmMain
                 Exit Sub
             End If
             For i As Integer = 1 To 6
-                If Boxes(i - 1).Tag = "1" Then
+                If Boxes(i - 1).Tag = "1" AndAlso My.Computer.Registry.GetValue(MyTweakerKey, "RegKey" & i, Nothing) IsNot Nothing Then
                     Dim Suffix As String = If(Boxes(i - 1).Checked, "", "b")
                     Dim MySubKey As String = My.Computer.Registry.GetValue(MyTweakerKey, "RegKey" & Suffix & i, Nothing)
                     Dim MyValueName As String = My.Computer.Registry.GetValue(MyTweakerKey, "Data" & Suffix & i, Nothing)

@@ -96,6 +96,7 @@ Partial Public Class FrmMain
             ApplyCheck(ChkDisableLanSettings, IeCP, "Connection Settings", 1, 0)
             ApplyCheck(ChkDisableLanSettings, IeCP, "Connwiz Admin Lock", 1, 0)
             ' The letters to hide are kept as the program's own text; ReadRegInfo finds each one in it.
+            ' Windows hides them through NoDrives, one bit a letter (A=1, B=2, C=4, ...).
             Dim DriveBoxes() As CheckBox = {ChkDisableA, ChkDisableC, ChkDisableD, ChkDisableE, ChkDisableF, ChkDisableG, ChkDisableH}
             If Pending(CbSpecific) Or Array.Exists(DriveBoxes, AddressOf Pending) Then
                 Dim Drives As String = ""
@@ -104,6 +105,11 @@ Partial Public Class FrmMain
                 Next
                 Drives &= Trim(CbSpecific.Text)
                 SetOrDelete("HKEY_LOCAL_MACHINE\SOFTWARE\TorsaNix\Winbubbles", Nothing, If(Drives = "", Nothing, Drives))
+                Dim Hidden As Integer = 0
+                For Each Letter As Char In UCase(Drives)
+                    If Letter >= "A"c And Letter <= "Z"c Then Hidden = Hidden Or (1 << (Asc(Letter) - Asc("A"c)))
+                Next
+                SetOrDelete(CuPolExp, "NoDrives", If(Hidden = 0, Nothing, CObj(Hidden)))
             End If
             ApplyCheck(ChkNoClose, CuPolExp, "NoClose", 1, 0)
             ApplyCheck(ChkNoRun, CuPolExp, "NoRun", 1, 0)
@@ -255,9 +261,9 @@ Partial Public Class FrmMain
     End Sub
 
     ''' <summary>
-    ''' The combo boxes and the first secondary start page have no marking of their own.
+    ''' The other combo boxes have no marking of their own.
     ''' </summary>
-    Private Sub CbBubbles_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles CbBubbles.SelectionChangeCommitted, cbAutoRunBehavior.SelectionChangeCommitted, CbSpecific.SelectionChangeCommitted, CbSpecific.TextUpdate, TxtOtherStartup.KeyPress
+    Private Sub CbBubbles_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles CbBubbles.SelectionChangeCommitted, cbAutoRunBehavior.SelectionChangeCommitted, CbSpecific.SelectionChangeCommitted, CbSpecific.TextUpdate
         ChkAeroOff_Click(sender, e)
     End Sub
 

@@ -57,10 +57,10 @@ Partial Public Class FrmMain
     End Sub
 
     ''' <summary>
-    ''' Typing marks the box. MenuShowDelay and MaxRecentDocs are numbers, so their boxes take
-    ''' digits only (and Backspace).
+    ''' Typing, or a pick from TxtMenuShowDelay's list, marks the box. MenuShowDelay and
+    ''' MaxRecentDocs are numbers, so their boxes take digits only (and Backspace).
     ''' </summary>
-    Private Sub TxtMenuShowDelay_KeyPress(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtMenuShowDelay.KeyPress, TxtRecentItems.KeyPress, TxtRecentItems.KeyDown, TxtLogonPrompt.KeyPress, TxtOtherStartup2.KeyPress, TxtOtherStartup3.KeyPress, TxtManufacturer.KeyPress, TxtModel.KeyPress, TxtPhone.KeyPress, TxtTime.KeyPress, TxtWebsite.KeyPress
+    Private Sub TxtMenuShowDelay_KeyPress(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtMenuShowDelay.KeyPress, TxtRecentItems.KeyPress, TxtRecentItems.KeyDown, TxtLogonPrompt.KeyPress, TxtOtherStartup2.KeyPress, TxtOtherStartup3.KeyPress, TxtManufacturer.KeyPress, TxtModel.KeyPress, TxtPhone.KeyPress, TxtTime.KeyPress, TxtWebsite.KeyPress, TxtIETitle.KeyPress, TxtStartupPage.KeyPress, TxtOtherStartup.KeyPress, TxtOwner.KeyPress, TxtOrg.KeyPress, TxtMenuShowDelay.SelectionChangeCommitted
         Dim Key As KeyPressEventArgs = TryCast(e, KeyPressEventArgs)
         If Key IsNot Nothing And (sender Is TxtMenuShowDelay Or sender Is TxtRecentItems) Then
             If Not (Char.IsDigit(Key.KeyChar) Or Char.IsControl(Key.KeyChar)) Then

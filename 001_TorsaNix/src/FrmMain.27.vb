@@ -82,6 +82,7 @@ Partial Public Class FrmMain
     Private Sub CmdRestore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdRestore.Click
         If MessageBox.Show("This will restore all icons to default. Do you want to continue?", "WinBubble", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
             IconRestore2()
+            OpenIcon()
         End If
     End Sub
 

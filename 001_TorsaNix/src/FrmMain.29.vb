@@ -79,11 +79,7 @@ Partial Public Class FrmMain
 
     Private Sub BtnWinFlog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnWinFlog.Click
         Try
-            If FindWinFlog() Then
-                Process.Start(AppDomain.CurrentDomain.BaseDirectory & "Addons\WinFlog.exe")
-            Else
-                MessageBox.Show("WinFlog was not found in the Addons folder.", "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            End If
+            Process.Start("services.msc")
         Catch ex As Exception
             MessageBox.Show("Error: " & ex.Message, "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try

@@ -61,7 +61,8 @@ Partial Public Class FrmMain
 
     ''' <summary>
     ''' "Restore to Windows Default": unticks every ticked tweak and applies it, after a Yes/No. The
-    ''' program's own boxes (My Tweaker, speech, all users) are left as they are.
+    ''' boxes that are ticked in Windows' default state are ticked instead. The program's own boxes
+    ''' (My Tweaker, speech, all users) are left as they are.
     ''' </summary>
     Private Sub BtnResetAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnResetAll.Click, MenuItem2.Click
         If MessageBox.Show("This will restore all settings to Windows default. Do you want to continue?", "WinBubble", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then Exit Sub
@@ -70,9 +71,10 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub UncheckTweaks(ByVal Parent As Control)
+        Dim DefaultOn() As CheckBox = {ChkDisableUAC, ChkTurnOffPopupBlocker, ChkEnableDownloadNotif, ChkEnableClearType, ChkTurnOffPhising, ChkClearPageFile, ChkEnableWelcome}
         For Each Ctrl As Control In Parent.Controls
-            If TypeOf Ctrl Is CheckBox AndAlso CType(Ctrl, CheckBox).Checked AndAlso Not Ctrl.Name.StartsWith("ChkMyTweaker") AndAlso Ctrl IsNot ChkSpeech AndAlso Ctrl IsNot ChkUser Then
-                CType(Ctrl, CheckBox).Checked = False
+            If TypeOf Ctrl Is CheckBox AndAlso CType(Ctrl, CheckBox).Checked <> Array.Exists(DefaultOn, Function(Box) Box Is Ctrl) AndAlso Not Ctrl.Name.StartsWith("ChkMyTweaker") AndAlso Ctrl IsNot ChkSpeech AndAlso Ctrl IsNot ChkUser Then
+                CType(Ctrl, CheckBox).Checked = Not CType(Ctrl, CheckBox).Checked
                 Ctrl.Tag = "click"
             End If
             UncheckTweaks(Ctrl)

@@ -13,5 +13,10 @@ Module NativeMethods
     Public Declare Function BitBlt Lib "gdi32" (ByVal hDestDC As Integer, ByVal x As Integer, ByVal y As Integer, ByVal nWidth As Integer, ByVal nHeight As Integer, ByVal hSrcDC As Integer, ByVal xSrc As Integer, ByVal ySrc As Integer, ByVal dwRop As Integer) As Integer
     Public Declare Function DeleteDC Lib "gdi32" (ByVal hdc As Integer) As Integer
     Public Declare Function DeleteObject Lib "gdi32" (ByVal hObject As Integer) As Integer
+    ''' <summary>
+    ''' Shell32 entry point, called only after the recycle bin icon values are rewritten so that
+    ''' Explorer redraws the bin; its return value is ignored.
+    ''' </summary>
+    Public Declare Auto Function SHUpdateRecycleBinIcon Lib "shell32.dll" () As Long
     Public Declare Function InternetGetConnectedState Lib "wininet" (ByRef lpdwFlags As Integer, ByVal dwReserved As Integer) As Boolean
 End Module

@@ -15,10 +15,10 @@ Public Class frmCommandPromptColor
         End If
 
         ' PadLeft keeps one-digit values two wide: 7 gives "07", so text is "7" and background
-        ' "0"; 0x1E gives text "E", background "1". A missing value reads as 0, the value that
-        ' means no colour is set (Hex(Nothing) would throw).
-        TextColor = Mid(Hex(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Command Processor", "DefaultColor", 0)).ToString.PadLeft(2, "0"c), 2)
-        BgColor = Mid(Hex(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Command Processor", "DefaultColor", 0)).ToString.PadLeft(2, "0"c), 1, 1)
+        ' "0"; 0x1E gives text "E", background "1". A missing value reads as 7, the
+        ' Default CMD colours: white text on black (Hex(Nothing) would throw).
+        TextColor = Mid(Hex(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Command Processor", "DefaultColor", 7)).ToString.PadLeft(2, "0"c), 2)
+        BgColor = Mid(Hex(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Command Processor", "DefaultColor", 7)).ToString.PadLeft(2, "0"c), 1, 1)
 
         ' List positions follow console colour numbers 0 to F, so letters a to f map to 10 to 15
         ' and digits convert straight to an index.
