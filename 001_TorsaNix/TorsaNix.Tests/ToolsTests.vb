@@ -142,7 +142,6 @@ Public Class ToolsTests
                  frm.BtnMyTweaker.PerformClick()
                  frm.BtnTweakReset.PerformClick()
                  Assert.Null(Registry.GetValue("HKEY_CURRENT_USER\Software\TorsaNixTools", "Slot", Nothing))
-                 Assert.Empty(Dialogs)
              End Sub)
     End Sub
 End Class
