@@ -14,19 +14,6 @@ Public Class IconsTests
         Return file
     End Function
 
-    ' Answers the next file dialog as a user would: types the name, clicks Open.
-    Private Shared Sub PickFile(ByVal name As String)
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   Dim dialog = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal)
-                                   If dialog Is Nothing Then Return
-                                   timer.Stop()
-                                   dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = name
-                                   CType(dialog.AcceptButton, Button).PerformClick()
-                               End Sub
-        timer.Start()
-    End Sub
-
     Private Shared Function IconsTab() As FrmMain
         Dim frm = DefaultForm(Of FrmMain)()
         frm.TabCtl.SelectedTab = frm.TbDesktopIcons

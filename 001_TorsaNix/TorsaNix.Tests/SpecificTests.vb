@@ -11,19 +11,6 @@ Public Class SpecificTests
              End Sub)
     End Sub
 
-    ' Answers the program's next OpenFileDg by typing the file into its name box (Mono's dialog has a combo box there) and clicking Open.
-    Private Shared Sub PickFile(ByVal file As String)
-        Dim timer As New Timer With {.Interval = 100}
-        AddHandler timer.Tick, Sub()
-                                   Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal)
-                                   If dialog Is Nothing Then Return
-                                   timer.Dispose()
-                                   dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.Text = "*.exe").Text = file
-                                   dialog.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
-                               End Sub
-        timer.Start()
-    End Sub
-
     <Fact>
     Public Sub HideAndShowComputerSetItsDesktopIconValue()
         OnSpecificTab(Sub(frm)

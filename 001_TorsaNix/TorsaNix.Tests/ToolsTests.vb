@@ -105,6 +105,36 @@ Public Class ToolsTests
     End Sub
 
     <Fact>
+    Public Sub AddMyShortcut_BrowseSetAndAdd_ListTheirItems_AndNewClears()
+        Const Place = "HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\MyComputer\NameSpace"
+        ClearKey(Place)
+        Dim calc = Environment.GetEnvironmentVariable("PATH").Split(":"c)(0) & "/calc.exe"
+        OnUi(Sub()
+                 ToolsTab().Button15.PerformClick()
+                 Dim win = DefaultForm(Of FrmMyComputer)()
+                 PickFile(calc)
+                 win.BtnBrowse1.PerformClick()
+                 Assert.Equal(calc & ",0", win.TxtIcon.Text)
+                 win.TxtName.Text = "Calculator"
+                 win.TxtToolTip.Text = "Adds up"
+                 win.BtnSet.PerformClick()
+                 Dim clsid = "HKEY_CLASSES_ROOT\CLSID\" & Registry.CurrentUser.OpenSubKey(Place.Substring(18)).GetSubKeyNames().Single()
+                 Assert.Equal(calc, Registry.GetValue(clsid & "\Shell\Open\command", "", Nothing))
+                 Assert.Equal("Adds up", Registry.GetValue(clsid & "\DefaultIcon", "InfoTip", Nothing))
+                 win.ChkIE.Checked = True
+                 win.ChkWinbubble.Checked = True
+                 win.Button14.PerformClick()
+                 Assert.Equal("Internet Explorer", Registry.GetValue(Place & "\{871C5380-42A0-1069-A2EA-08002B30309D}", "", Nothing))
+                 Assert.Equal({"Calculator", "Internet Explorer", "WinBubble"}, win.LstList.Items.Cast(Of String).OrderBy(Function(v) v))
+                 Dim bubble = Registry.CurrentUser.OpenSubKey(Place.Substring(18)).GetSubKeyNames().Single(Function(k) Registry.GetValue(Place & "\" & k, "", Nothing) = "WinBubble")
+                 Assert.Equal(Application.ExecutablePath, Registry.GetValue("HKEY_CLASSES_ROOT\CLSID\" & bubble & "\Shell\Open\command", "", Nothing))
+                 win.BtnNew.PerformClick()
+                 Assert.Equal("", win.TxtName.Text & win.TxtFileFolder.Text & win.TxtIcon.Text & win.TxtToolTip.Text)
+                 win.Close()
+             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Backup_ExportsTheLocationWithItsSubkeys()
         OnUi(Sub()
                  Dim regFile = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "disk.reg")

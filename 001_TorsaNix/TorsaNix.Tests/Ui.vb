@@ -68,6 +68,19 @@ Public Module Ui
         Typed.Enqueue(text)
     End Sub
 
+    ''' <summary>Answers the next file dialog as a user would: types the name, clicks Open; call it inside OnUi.</summary>
+    Public Sub PickFile(ByVal name As String)
+        Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   Dim dialog = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal)
+                                   If dialog Is Nothing Then Return
+                                   timer.Stop()
+                                   dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = name
+                                   CType(dialog.AcceptButton, Button).PerformClick()
+                               End Sub
+        timer.Start()
+    End Sub
+
     Private Sub AnswerModal(ByVal sender As Object, ByVal e As EventArgs)
         Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal)
         If dialog Is Nothing Then Waited = 0 : Return

@@ -84,7 +84,12 @@ Public Class FrmMyComputer
             My.Computer.Registry.SetValue(ChkAllUsers.Tag & "\" & NameSpacePath() & "\" & MyGuid, Nothing, TxtName.Text, RegistryValueKind.String)
             ' The CLSID keys always go under HKEY_CLASSES_ROOT, whatever ChkAllUsers says.
             My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\" & MyGuid & "\Shell\Open\command", Nothing, TxtFileFolder.Text, RegistryValueKind.String)
-            My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\" & MyGuid & "\DefaultIcon", Nothing, TxtIcon.Text, RegistryValueKind.String)
+            ' "(default)", which BtnBrowse1 gives a folder, leaves the CLSID without a DefaultIcon.
+            If TxtIcon.Text.Trim <> "" And TxtIcon.Text.Trim.ToLower <> "(default)" Then
+                My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\" & MyGuid & "\DefaultIcon", Nothing, TxtIcon.Text, RegistryValueKind.String)
+            End If
+            ' The tooltip is stored as the InfoTip value under the DefaultIcon subkey.
+            If TxtToolTip.Text.Trim <> "" Then My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\" & MyGuid & "\DefaultIcon", "InfoTip", TxtToolTip.Text, RegistryValueKind.String)
             LoadList()
         Catch ex As System.Exception
             ' Writes made before a failure stay in place.
@@ -110,7 +115,54 @@ Public Class FrmMyComputer
     End Sub
 
     Private Sub BtnBrowse1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBrowse1.Click
+        If RbFile.Checked = True Then
+            ' A file is its own command, and its first icon (",0") the item's icon.
+            Dim Ofd As New OpenFileDialog With {.FileName = "*.exe", .Filter = "Exe files|*.exe|All files|*.*"}
+            ' Cancel leaves the fields as they were.
+            If Ofd.ShowDialog = DialogResult.Cancel Then Exit Sub
+            TxtFileFolder.Text = Ofd.FileName
+            TxtIcon.Text = Ofd.FileName & ",0"
+        ElseIf RbFolder.Checked = True Then
+            Dim Fbd As New FolderBrowserDialog()
+            If Fbd.ShowDialog = DialogResult.Cancel Then Exit Sub
+            ' Quoted, so a path with spaces reaches explorer.exe as one argument.
+            TxtFileFolder.Text = "explorer.exe """ & Fbd.SelectedPath & """"
+            TxtIcon.Text = "(default)"
+        End If
+    End Sub
 
+    Private Sub BtnBrowse2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBrowse2.Click
+        Dim Ofd As New OpenFileDialog With {.FileName = "*.ico", .Filter = "Icon files|*.ico;*.exe;*.dll|All files|*.*"}
+        If Ofd.ShowDialog = DialogResult.Cancel Then Exit Sub
+        TxtIcon.Text = Ofd.FileName & ",0"
+    End Sub
+
+    Private Sub BtnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNew.Click
+        TxtName.Text = ""
+        TxtFileFolder.Text = ""
+        TxtIcon.Text = ""
+        TxtToolTip.Text = ""
+    End Sub
+
+    ' Adds each ticked item to the chosen place, by name: Windows' own items under their shell
+    ' CLSID, and WinBubble as a new CLSID that opens this program, the way Set adds a file.
+    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
+        Try
+            Dim Items() As CheckBox = {ChkAdminTools, ChkNetworkIcon, ChkAddCPMyComp, ChkIE, ChkMySharingFolder}
+            Dim Clsids() As String = {"{D20EA4E1-3957-11d2-A40B-0C5020524153}", "{6DFD7C5C-2451-11d3-A299-00C04F8EF6AF}", "{21EC2020-3AEA-1069-A2DD-08002B30309D}", "{871C5380-42A0-1069-A2EA-08002B30309D}", "{ED228FDF-9EA8-4870-83b1-96b02CFE0D52}"}
+            For i As Integer = 0 To Items.Length - 1
+                If Items(i).Checked Then My.Computer.Registry.SetValue(ChkAllUsers.Tag & "\" & NameSpacePath() & "\" & Clsids(i), Nothing, Items(i).Text, RegistryValueKind.String)
+            Next
+            If ChkWinbubble.Checked Then
+                Dim MyGuid As String = "{" & System.Guid.NewGuid.ToString & "}"
+                My.Computer.Registry.SetValue(ChkAllUsers.Tag & "\" & NameSpacePath() & "\" & MyGuid, Nothing, ChkWinbubble.Text, RegistryValueKind.String)
+                My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\" & MyGuid & "\Shell\Open\command", Nothing, Application.ExecutablePath, RegistryValueKind.String)
+                My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\" & MyGuid & "\DefaultIcon", Nothing, Application.ExecutablePath & ",0", RegistryValueKind.String)
+            End If
+            LoadList()
+        Catch ex As System.Exception
+            MessageBox.Show("Error: " & ex.Message, "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
    
