@@ -1,4 +1,4 @@
-' STAND-IN, not the program's own code: shell32, kernel32, gdi32 and wininet don't exist off
+' STAND-IN, not the program's own code: shell32, kernel32, gdi32, user32 and wininet don't exist off
 ' Windows, so the build takes this module instead of src/NativeMethods.vb there. Same names and
 ' signatures; the work is done in managed code where it can be (icons, drive types, network
 ' state); the screen-copy calls are a plain stand-in that yields a blank picture of screen size,
@@ -11,14 +11,16 @@ Module NativeMethods
     ' pointers above 2 GB, so each is copied into a page mapped below 2 GB (MAP_32BIT).
     <DllImport("libc")> Private Function mmap(ByVal addr As IntPtr, ByVal length As UIntPtr, ByVal prot As Integer, ByVal flags As Integer, ByVal fd As Integer, ByVal offset As IntPtr) As IntPtr
     End Function
-    Private ReadOnly KeepAlive As New List(Of Object)
+    <DllImport("libc")> Private Function munmap(ByVal addr As IntPtr, ByVal length As UIntPtr) As Integer
+    End Function
+    Private ReadOnly KeepAlive As New Dictionary(Of IntPtr, Object)
 
     Private Function LowHandle(ByVal handle As IntPtr, ByVal owner As Object) As IntPtr
         Dim low As IntPtr = mmap(IntPtr.Zero, New UIntPtr(4096UI), 3, &H22 Or &H40, -1, IntPtr.Zero)
         Dim buffer(511) As Byte
         Marshal.Copy(handle, buffer, 0, buffer.Length)
         Marshal.Copy(buffer, 0, low, buffer.Length)
-        KeepAlive.Add(owner)
+        KeepAlive.Add(low, owner)
         Return low
     End Function
 
@@ -34,6 +36,16 @@ Module NativeMethods
         Catch ex As Exception
             Return IntPtr.Zero
         End Try
+    End Function
+
+    ''' <summary>Frees an icon that ExtractIcon gave; False, as the real call returns, for any other handle.</summary>
+    Public Function DestroyIcon(ByVal hIcon As IntPtr) As Boolean
+        Dim owner As Object = Nothing
+        If Not KeepAlive.TryGetValue(hIcon, owner) OrElse Not TypeOf owner Is Icon Then Return False
+        KeepAlive.Remove(hIcon)
+        DirectCast(owner, Icon).Dispose()
+        munmap(hIcon, New UIntPtr(4096UI))
+        Return True
     End Function
 
     ''' <summary>Win32 numbering: 1 no such root, 2 removable, 3 fixed, 4 network, 5 CD-ROM, 6 RAM disk.</summary>

@@ -15,7 +15,7 @@ Partial Public Class FrmMain
         Dim rn As Integer
 
         'Icono1
-        If cbFiletype.Text Is Nothing Then
+        If String.IsNullOrEmpty(cbFiletype.Text) Then
             ' ".txt" is used as the file type when the combo box has no text.
             cbFiletype.Text = ".txt"
         End If
@@ -49,9 +49,13 @@ Partial Public Class FrmMain
                 Try
                     ' Only this extraction reports a failure to the user, naming the path it
                     ' tried.
-                    PictureBox1.Image = System.Drawing.Icon.FromHandle(rn).ToBitmap
+                    Using ico As Icon = System.Drawing.Icon.FromHandle(rn)
+                        PictureBox1.Image = ico.ToBitmap
+                    End Using
                 Catch ex As Exception
                     MessageBox.Show("Error: " & StrIcon, "WinBubbles", MessageBoxButtons.OK, MessageBoxIcon.Hand)
+                Finally
+                    DestroyIcon(New IntPtr(rn))
                 End Try
             End If
             ' Shows the resolved path and index even when extraction failed, e.g.
@@ -282,7 +286,7 @@ Partial Public Class FrmMain
 
         End If
         'Icono 9
-        StrIcon = OpenINIFileIcon(Mid(Environment.GetFolderPath(Environment.SpecialFolder.MyMusic), 1, Len(Environment.GetFolderPath(Environment.SpecialFolder.MyMusic)) - 5) & "\Videos\Desktop.ini")
+        StrIcon = OpenINIFileIcon(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) & "\Videos\Desktop.ini")
         If StrIcon <> "" Then
 
             If InStr(StrIcon, ",", CompareMethod.Text) > 0 = True Then
@@ -307,7 +311,7 @@ Partial Public Class FrmMain
 
         End If
         'Icono 10
-        StrIcon = OpenINIFileIcon(Mid(Environment.GetFolderPath(Environment.SpecialFolder.MyMusic), 1, Len(Environment.GetFolderPath(Environment.SpecialFolder.MyMusic)) - 5) & "\Contacts\Desktop.ini")
+        StrIcon = OpenINIFileIcon(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) & "\Contacts\Desktop.ini")
         If StrIcon <> "" Then
 
             If InStr(StrIcon, ",", CompareMethod.Text) > 0 = True Then
@@ -332,7 +336,7 @@ Partial Public Class FrmMain
 
         End If
         'Icono 11
-        StrIcon = OpenINIFileIcon(Mid(Environment.GetFolderPath(Environment.SpecialFolder.MyMusic), 1, Len(Environment.GetFolderPath(Environment.SpecialFolder.MyMusic)) - 5) & "\Downloads\Desktop.ini")
+        StrIcon = OpenINIFileIcon(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) & "\Downloads\Desktop.ini")
         If StrIcon <> "" Then
 
             If InStr(StrIcon, ",", CompareMethod.Text) > 0 = True Then
@@ -546,7 +550,7 @@ Partial Public Class FrmMain
         End If
 
         'Icono 18
-        StrIcon = OpenINIFileIcon(Mid(Environment.GetFolderPath(Environment.SpecialFolder.MyMusic), 1, Len(Environment.GetFolderPath(Environment.SpecialFolder.MyMusic)) - 5) & "\Desktop\Desktop.ini")
+        StrIcon = OpenINIFileIcon(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) & "\Desktop\Desktop.ini")
         If StrIcon <> "" Then
 
             If InStr(StrIcon, ",", CompareMethod.Text) > 0 = True Then

@@ -4,6 +4,7 @@
 ''' </summary>
 Module NativeMethods
     Public Declare Auto Function ExtractIcon Lib "shell32" (ByVal hInstance As IntPtr, ByVal lpszExeFileName As String, ByVal nIconIndex As Integer) As IntPtr
+    Public Declare Function DestroyIcon Lib "user32" (ByVal hIcon As IntPtr) As Boolean
     Public Declare Auto Function GetDriveType Lib "kernel32" (ByVal nDrive As String) As Integer
     Public Declare Auto Function CreateDC Lib "gdi32" (ByVal lpDriverName As String, ByVal lpDeviceName As String, ByVal lpOutput As String, ByVal lpInitData As String) As Integer
     Public Declare Function CreateCompatibleDC Lib "gdi32" (ByVal hdc As Integer) As Integer
