@@ -25,6 +25,7 @@ Partial Public Class FrmMain
     ''' falls through and the click does nothing.
     ''' </summary>
     Private Sub LinkLabel13_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel13.LinkClicked
+        If ListViewUtil.SelectedItems.Count = 0 Then Exit Sub
         ' Only the first entry of SelectedItems is read, so if several items are selected, that
         ' first entry alone decides the page.
         If ListViewUtil.SelectedItems(0).Text.ToLower = "command prompt" Then
@@ -150,7 +151,7 @@ Partial Public Class FrmMain
             Process.Start("http://blog.tools.example/")
         ElseIf ListViewUtil.SelectedItems(0).Text.ToLower = "take own" Then
             Process.Start("http://tools.example/cmd/takeown.html")
-        ElseIf ListViewUtil.SelectedItems(0).Text.ToLower = "take own" Then
+        ElseIf ListViewUtil.SelectedItems(0).Text.ToLower = "subst" Then
             Process.Start("http://tools.example/cmd/subst.html")
         End If
     End Sub
