@@ -37,16 +37,18 @@ Partial Public Class FrmMain
                     Try
                         My.Computer.Registry.CurrentUser.DeleteSubKeyTree("Software\Microsoft\Internet Explorer\MenuExt\" & LstContextMenu.SelectedItem)
                     Catch ex As Exception
+                        Throw
                     End Try
                     MessageBox.Show("Selected Context Menu item has been removed.", "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     BtnContextComp_Click(BtnContextInternet, System.EventArgs.Empty)
                 ElseIf LCase(LstContextMenu.Tag) = "cp" Then
                     Try
                         ' HKEY_CLASSES_ROOT merges per-user and machine-wide classes, so this
-                        ' delete can need administrator rights. Any failure is swallowed and the
-                        ' list is still reloaded.
+                        ' delete can need administrator rights. Any failure goes to the outer
+                        ' handler, which skips the list refresh.
                         My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("CLSID\{5399E694-6CE5-4D6C-8FCE-1D8870FDCBA0}\shell\" & LstContextMenu.SelectedItem)
                     Catch ex As Exception
+                        Throw
                     End Try
                     BtnContextComp_Click(BtnContextCP, System.EventArgs.Empty)
                     MessageBox.Show("Selected Context Menu item has been removed.", "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -95,10 +97,13 @@ Partial Public Class FrmMain
                     Try
                         ' The extension's default value names its ProgID, and the verbs live under
                         ' that ProgID. For example, ".txt" with default "txtfile" gives
-                        ' "txtfile\shell\<item>". If the extension has no default value, the path
-                        ' no longer points at a ProgID.
-                        My.Computer.Registry.ClassesRoot.DeleteSubKeyTree(Registry.GetValue("HKEY_CLASSES_ROOT" & "\" & CbFileType2.Text, Nothing, Nothing) + "\shell\" & LstContextMenu.SelectedItem)
+                        ' "txtfile\shell\<item>". If the extension has no default value, nothing
+                        ' is deleted and an error is shown.
+                        Dim progId As String = CStr(Registry.GetValue("HKEY_CLASSES_ROOT" & "\" & CbFileType2.Text, Nothing, Nothing))
+                        If String.IsNullOrEmpty(progId) Then Throw New InvalidOperationException("The selected file type has no associated program.")
+                        My.Computer.Registry.ClassesRoot.DeleteSubKeyTree(progId + "\shell\" & LstContextMenu.SelectedItem)
                     Catch ex As Exception
+                        Throw
                     End Try
                     CbFileType2_SelectedIndexChanged(CbFileType2, System.EventArgs.Empty)
                     MessageBox.Show("Selected Context Menu item has been removed.", "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -142,6 +147,7 @@ Partial Public Class FrmMain
                                         End If
                                     End If
                                 Next
+                                k.Close()
                             End If
                         ElseIf OpenWith(LstContextMenu.SelectedIndex).IndexOf("OpenWithProgids") > -1 Then
                             ' Dropping everything up to the first backslash strips the hive name,
@@ -152,6 +158,7 @@ Partial Public Class FrmMain
                             ' In OpenWithProgids each ProgID is a value name with no meaningful
                             ' data, so the item is deleted as a value.
                             k.DeleteValue(LstContextMenu.SelectedItem)
+                            k.Close()
                         End If
                     End If
                     ' Under HKEY_CLASSES_ROOT, OpenWithList entries are subkeys named after the
@@ -161,6 +168,7 @@ Partial Public Class FrmMain
                     ElseIf OpenWith(LstContextMenu.SelectedIndex).IndexOf("HKEY_CLASSES_ROOT\" & CbFileType2.Text & "\OpenWithProgids") > -1 Then
                         Dim k As Microsoft.Win32.RegistryKey = My.Computer.Registry.ClassesRoot.OpenSubKey(CStr(CbFileType2.Text + "\" + "OpenWithProgids"), True)
                         k.DeleteValue(LstContextMenu.SelectedItem)
+                        k.Close()
                     End If
 
                     ' Reloads the "Open with" list so the indexes in OpenWith match the items
