@@ -100,6 +100,8 @@ Partial Public Class FrmMain
                 ExportSettings(SaveFileDg.FileName, "HKEY_CLASSES_ROOT\" & Registry.GetValue("HKEY_CLASSES_ROOT\" & CbFileType2.Text, Nothing, Nothing) & "\shell")
             ElseIf LCase(LstContextMenu.Tag) = "openwith" Then
                 ExportSettings(SaveFileDg.FileName, OpenWith(LstContextMenu.SelectedIndex))
+            Else
+                Exit Sub
             End If
             ' Windows merges a .reg file into the registry when it is double-clicked, which puts
             ' the exported key back.
@@ -161,6 +163,7 @@ Partial Public Class FrmMain
                                 Dim myAccessKey As RegistryKey
                                 myAccessKey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Internet Explorer\TypedURLs", True)
                                 myAccessKey.DeleteValue("url" & k, False)
+                                myAccessKey.Close()
                             End If
                         Loop
                         CbTypeURL.Items.Clear()
@@ -193,9 +196,8 @@ Partial Public Class FrmMain
                 ' failure lands in the Catch.
                 My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\explorer\DriveIcons\" & cbDriveLabel.Text & "\DefaultLabel", Nothing, Trim(TxtDriveLabel.Text))
 
-                ' This compares against the untrimmed text. If the label has leading or trailing
-                ' spaces, it never matches and no confirmation appears.
-                If My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\explorer\DriveIcons\" & Trim(cbDriveLabel.Text) & "\DefaultLabel", Nothing, Nothing) = TxtDriveLabel.Text Then
+                ' This compares against the trimmed text, the same value that was written above.
+                If My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\explorer\DriveIcons\" & Trim(cbDriveLabel.Text) & "\DefaultLabel", Nothing, Nothing) = Trim(TxtDriveLabel.Text) Then
                     MessageBox.Show("Drive Label setting was completed successfully", "WinBubble", Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
 
                 End If
@@ -296,6 +298,7 @@ Partial Public Class FrmMain
                 Application.DoEvents()
             Else
                 Try
+                    sr.Close()
                     strm = client.OpenRead("http://updates.example/download/winbubbles.txt")
                     sr = New StreamReader(strm, System.Text.Encoding.UTF8, False)
                     S = sr.ReadLine
@@ -330,6 +333,9 @@ Partial Public Class FrmMain
             End If
         Catch
             Return False
+        Finally
+            If sr IsNot Nothing Then sr.Close()
+            strm.Close()
         End Try
 
         Return False
