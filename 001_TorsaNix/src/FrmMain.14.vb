@@ -21,7 +21,11 @@ Partial Public Class FrmMain
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click, Button12.Click, BtnunInstall.Click
 
         ' Show keeps the main window usable; passing Me makes it the owner.
-        My.Forms.FrmGuid.Show(Me)
+        If My.Forms.FrmGuid.Visible Then
+            My.Forms.FrmGuid.Activate()
+        Else
+            My.Forms.FrmGuid.Show(Me)
+        End If
 
     End Sub
 
