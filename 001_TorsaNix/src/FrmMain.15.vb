@@ -357,9 +357,10 @@ Partial Public Class FrmMain
             ' the cleared slots.
             My.Computer.Registry.LocalMachine.DeleteSubKeyTree("SOFTWARE\TorsaNix\WinBubbles\MyTweaker")
         Catch ex As Exception
-            ' A missing tree is expected after an earlier reset. Other exceptions are dropped too,
-            ' since the sub ends either way.
+            ' A missing tree is expected after an earlier reset. Other exceptions are reported,
+            ' since the stored tweak definitions are still in place.
             If ex.Message = "Cannot delete a subkey tree because the subkey does not exist." Then Exit Sub
+            MessageBox.Show("Error: My Tweaker could not be reset. " & ex.Message, "Winbubble 1.70", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     ''' <summary>
