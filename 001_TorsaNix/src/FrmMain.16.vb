@@ -85,6 +85,7 @@ Partial Public Class FrmMain
                         regkey.DeleteValue(value, False)
                     End If
                 Next
+                regkey.Close()
             End If
         Catch ex As Exception
         End Try
@@ -184,6 +185,7 @@ Partial Public Class FrmMain
                 PctIcon4.Image = Icon.FromHandle(New IntPtr(hIconDefault)).ToBitmap
             End If
         End If
+        If hIconDefault > 0 Then DestroyIcon(New IntPtr(hIconDefault))
 
         ' Dir with FileAttribute.Volume returns the volume label of the drive, or "" when it has
         ' none.
@@ -466,8 +468,8 @@ Partial Public Class FrmMain
 
             End If
         Else
-            ' Answering No disables BtnApply even if other changes are pending.
-            Me.BtnApply.Enabled = False
+            ' Answering No disables BtnApply only when no other changes are pending.
+            If Not Me.BtnApply.BackColor = Color.Yellow Then Me.BtnApply.Enabled = False
         End If
     End Sub
     ''' <summary>
@@ -513,11 +515,10 @@ Partial Public Class FrmMain
                     iconStr = Mid(iconStr, 1, InStr(iconStr, ",", CompareMethod.Text) - 1)
 
                     ' Quotes are stripped and tokens expanded only when the value contains a
-                    ' comma. Replace is case-sensitive, so only the all-lowercase spellings of
-                    ' these tokens are replaced.
+                    ' comma. The tokens are matched without regard to case.
                     iconStr = iconStr.Replace(Chr(34), "")
-                    iconStr = iconStr.Replace("%SystemRoot%\System32".ToLower, Environment.GetFolderPath(System.Environment.SpecialFolder.System).ToLower)
-                    iconStr = iconStr.Replace("%ProgramFiles%".ToLower, Environment.GetFolderPath(System.Environment.SpecialFolder.ProgramFiles).ToLower)
+                    iconStr = Replace(iconStr, "%SystemRoot%\System32", Environment.GetFolderPath(System.Environment.SpecialFolder.System).ToLower, , , CompareMethod.Text)
+                    iconStr = Replace(iconStr, "%ProgramFiles%", Environment.GetFolderPath(System.Environment.SpecialFolder.ProgramFiles).ToLower, , , CompareMethod.Text)
                 Else
                     StrIcon = 0
                 End If
@@ -536,6 +537,7 @@ Partial Public Class FrmMain
                     End Try
 
                 End If
+                If hIcon > 0 Then DestroyIcon(New IntPtr(hIcon))
                 ' The label shows "path,index" even when no icon was extracted.
                 Me.lblFtypeicon.Text = iconStr & "," & StrIcon.ToString
 
