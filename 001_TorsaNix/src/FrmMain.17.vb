@@ -42,6 +42,7 @@ Partial Public Class FrmMain
         'Read HKCU,common
 
         regk = My.Computer.Registry.ClassesRoot.OpenSubKey("Applications", True)
+        Try
         ' Source 1: the per-user Explorer OpenWithList. Its value data are application names.
         reg1 = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\FileExts\" + CbFileType2.Text + "\OpenWithList", True)
 
@@ -80,6 +81,7 @@ Partial Public Class FrmMain
 
 
         ' Source 2: per-user OpenWithProgids. Its value names are ProgIDs, not application names.
+        If reg1 IsNot Nothing Then reg1.Close()
         reg1 = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\FileExts\" + CbFileType2.Text + "\OpenWithProgids", True)
 
         j = 0
@@ -91,6 +93,7 @@ Partial Public Class FrmMain
                 s5 = Registry.GetValue("HKEY_CLASSES_ROOT\" + s2 + "\shell\Play\command", Nothing, Nothing)
 
                 j = 0
+                cvers = False
                 ' The loop body runs before its condition, so an empty list must exit here, or
                 ' Items(0) would throw.
                 Do
@@ -134,6 +137,7 @@ Partial Public Class FrmMain
         j = 0
         ' Source 3: the machine-wide OpenWithList under the extension's own HKCR key. Here the
         ' application names are subkeys.
+        If reg1 IsNot Nothing Then reg1.Close()
         reg1 = My.Computer.Registry.ClassesRoot.OpenSubKey(CbFileType2.Text.Trim() + "\OpenWithList", True)
 
         If reg1 IsNot Nothing Then
@@ -168,6 +172,7 @@ Partial Public Class FrmMain
         j = 0
         ' Source 4: machine-wide OpenWithProgids. These are compared by their resolved command, so
         ' two ProgIDs that launch the same command show once.
+        If reg1 IsNot Nothing Then reg1.Close()
         reg1 = My.Computer.Registry.ClassesRoot.OpenSubKey(CbFileType2.Text + "\OpenWithProgids", True)
 
         If reg1 IsNot Nothing Then
@@ -214,6 +219,7 @@ Partial Public Class FrmMain
         If CbFileType2.Text.Trim.ToLower = ".txt" Or CbFileType2.Text.Trim.ToLower = ".xml" Or CbFileType2.Text.Trim.ToLower = ".ini" Then
 
 
+            If reg1 IsNot Nothing Then reg1.Close()
             reg1 = My.Computer.Registry.ClassesRoot.OpenSubKey("SystemFileAssociations\text\OpenWithList", True)
 
             If reg1 IsNot Nothing Then
@@ -233,8 +239,11 @@ Partial Public Class FrmMain
             End If
         End If
 
+        Finally
+            If reg1 IsNot Nothing Then reg1.Close()
+            regk.Close()
+        End Try
         reg1 = Nothing
-        regk.Close()
         regk = Nothing
 
 
@@ -307,15 +316,15 @@ Partial Public Class FrmMain
 
             If TxtToolTip.Text.Trim <> "" Then
 
-                My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\" + lblGuid.Text + "\DefaultIcon", "InfoTip", TxtToolTip.Text, RegistryValueKind.String)
+                My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\" + lblGuid.Text, "InfoTip", TxtToolTip.Text, RegistryValueKind.String)
 
             End If
 
             If TxtIcon.Text.Trim <> "" Then
 
-                My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\" + newguid, Nothing, TxtName.Text, RegistryValueKind.String)
+                My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\" + lblGuid.Text, Nothing, TxtName.Text, RegistryValueKind.String)
 
-                My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\" + newguid + "\Shell\Open\command", Nothing, TxtFileFolder.Text, RegistryValueKind.String)
+                My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\" + lblGuid.Text + "\Shell\Open\command", Nothing, TxtFileFolder.Text, RegistryValueKind.String)
 
             End If
 
@@ -483,6 +492,7 @@ Partial Public Class FrmMain
                     Dim reg1 As Microsoft.Win32.RegistryKey = Registry.LocalMachine.OpenSubKey("Software\Policies\Microsoft\Windows\System", True)
                     ' False: no exception if the value has already gone.
                     reg1.DeleteValue("UseOEMBackground", False)
+                    reg1.Close()
 
                 End If
 
