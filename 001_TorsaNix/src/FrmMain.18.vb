@@ -118,7 +118,7 @@ Partial Public Class FrmMain
         GetIconFromFile(ImageIcon, ListViewUtil, "%ProgramFiles%\Windows NT\Accessories\wordpad.exe", 0, "Wordpad")
     End Sub
     Private Sub ListViewUtil_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewUtil.Click
-        If ListViewUtil.SelectedItems IsNot Nothing Then
+        If ListViewUtil.SelectedItems.Count > 0 Then
             Return
         End If
         LinkLabel13.Hide()
@@ -187,7 +187,7 @@ Partial Public Class FrmMain
                     If OpenFileDg.CheckFileExists = True Or OpenFileDg.CheckPathExists = True Then Process.Start(OpenFileDg.FileName)
                 End If
             Catch ex3 As Exception
-
+                MessageBox.Show(ex3.Message, "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End Try
         ElseIf ListViewUtil.SelectedItems(0).Text.ToLower = "dvd" Then
             Process.Start("wmplayer", "/device:dvd")
@@ -207,7 +207,7 @@ Partial Public Class FrmMain
             Process.Start("C:\Program Files\Windows Defender\MSASCui.exe")
         ElseIf ListViewUtil.SelectedItems(0).Text.ToLower = "audio cd" Then
             ' The argument names the device for the player to open, here the audio CD drive.
-            Process.Start("wmplayer", "/device:audio cd")
+            Process.Start("wmplayer", "/device:AudioCD")
         ElseIf ListViewUtil.SelectedItems(0).Text.ToLower = "screenshot" Then
             CaptureScreen()
             'Copy the Background back into the PictureBox.
