@@ -136,7 +136,7 @@ Partial Public Class FrmMain
         End If
         'Transfer Files Using Bluetooth
         If ListViewUtil.SelectedItems(0).Text.ToLower = "transfer files using bluetooth" Then
-            Process.Start("c:\windows\System32\DriverStore\FileRepository\bth.inf_x86_neutral_e9873718d5894498\fsquirt.exe", "/k gpupdate /force") : Exit Sub
+            Process.Start("c:\windows\System32\DriverStore\FileRepository\bth.inf_x86_neutral_e9873718d5894498\fsquirt.exe") : Exit Sub
         End If
         'Group Policy Editor
         If ListViewUtil.SelectedItems(0).Text.ToLower = "group policy editor" Then
