@@ -85,14 +85,17 @@ Partial Public Class FrmMain
                     ' Only the first character of the combo text is used as the drive letter. For
                     ' example, "E: Data" gives the key Drives\E\DefaultIcon.
                     If My.Computer.Registry.GetValue("HKEY_CLASSES_ROOT\Applications\Explorer.exe\Drives\" & Mid(CbDriveIcon.Text, 1, 1) & "\DefaultIcon", Nothing, Nothing) IsNot Nothing Then
-                        ' A failed delete is ignored, and the preview and Tag are still cleared
-                        ' afterwards.
+                        ' A failed delete leaves the preview and Tag as they were, and only
+                        ' interactive mode reports it.
                         Try
                             My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("Applications\Explorer.exe\Drives\" & Mid(CbDriveIcon.Text, 1, 1) & "\DefaultIcon")
+                            PctIcon4.Image = Nothing
+                            CmdBrowseIcon4.Tag = ""
                         Catch ex As Exception
+                            If Restore2 = 0 Then
+                                MessageBox.Show("Error: " & ex.Message, "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            End If
                         End Try
-                        PctIcon4.Image = Nothing
-                        CmdBrowseIcon4.Tag = ""
                     Else
                         CmdBrowseIcon4.Tag = ""
                         PctIcon4.Image = Nothing
@@ -168,6 +171,7 @@ Partial Public Class FrmMain
                     ' Passing False makes DeleteValue silent when the value has vanished since the
                     ' check above.
                     regkey.DeleteValue("ForceClassicControlPanel", False)
+                    regkey.Close()
                     ' This restart prompt is not gated by Restore2, so it also appears during
                     ' IconRestore2 whenever the value existed.
                     MessageBox.Show("Please restart your computer. Thank you.", "Winbubble 1.77", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -209,6 +213,7 @@ Partial Public Class FrmMain
                 If My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\explorer\Shell Icons", "4", Nothing) <> "" Then
                     Dim regkey As RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\explorer\Shell Icons", True)
                     regkey.DeleteValue("4", False)
+                    regkey.Close()
                     PctIcon13.Image = Nothing
                     CmdBrowseIcon13.Tag = ""
                 End If
