@@ -84,8 +84,8 @@ Partial Public Class FrmMain
         ElseIf ListViewUtil.SelectedItems(0).Text.ToLower = "display color configuration" Then
             Process.Start("dccw.exe")
         ElseIf ListViewUtil.SelectedItems(0).Text.ToLower = "local users and groups" Then
-            ' This branch opens the console file by its full path, not by name like the others.
-            Process.Start("C:\Windows\System32\en-US\lusrmgr.msc")
+            ' This branch opens the console file by name, like the others.
+            Process.Start("lusrmgr.msc")
         ElseIf ListViewUtil.SelectedItems(0).Text.ToLower = "calculator" Then
             Process.Start("calc.exe")
         ElseIf ListViewUtil.SelectedItems(0).Text.ToLower = "sound recorder" Then
@@ -247,7 +247,6 @@ Partial Public Class FrmMain
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "File Compare")
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "finger")
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "netstat")
-        GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "netstat")
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "at")
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "net")
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "netsh")
@@ -264,15 +263,15 @@ Partial Public Class FrmMain
         ' The entry is added only if the tool's file exists, so the list shows only tools present
         ' on this system. The check looks at the tool itself, while the icon still comes from
         ' cmd.exe.
-        If File.Exists("C:\Windows\System32\tzutil.exe") = True Then GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "tzutil")
+        If File.Exists(Environment.ExpandEnvironmentVariables("%windir%\System32\tzutil.exe")) = True Then GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "tzutil")
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "Microsoft Time Zone Refresh")
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "Sets Environment Variables")
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "sc")
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "schtasks")
         ' The same existence rule applies to each conditional entry below. Unconditional entries
         ' are listed whether or not the tool is installed.
-        If (File.Exists("C:\Windows\System32\sdclt.exe")) = True Then GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "sdclt")
-        If (File.Exists("C:\Windows\System32\nltest.exe")) = True Then GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "nltest")
+        If (File.Exists(Environment.ExpandEnvironmentVariables("%windir%\System32\sdclt.exe"))) = True Then GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "sdclt")
+        If (File.Exists(Environment.ExpandEnvironmentVariables("%windir%\System32\nltest.exe"))) = True Then GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "nltest")
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "relog")
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "RpcPing")
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "qwinsta")
@@ -284,22 +283,22 @@ Partial Public Class FrmMain
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "forfiles")
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "ftp")
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "gpresult")
-        If (File.Exists("C:\Windows\System32\hwrcomp.exe")) = True Then GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "hwrcomp")
-        If (File.Exists("C:\Windows\System32\hwrreg.exe")) = True Then GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "hwrreg")
-        If (File.Exists("C:\Windows\System32\djoin.exe")) = True Then GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "djoin")
+        If (File.Exists(Environment.ExpandEnvironmentVariables("%windir%\System32\hwrcomp.exe"))) = True Then GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "hwrcomp")
+        If (File.Exists(Environment.ExpandEnvironmentVariables("%windir%\System32\hwrreg.exe"))) = True Then GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "hwrreg")
+        If (File.Exists(Environment.ExpandEnvironmentVariables("%windir%\System32\djoin.exe"))) = True Then GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "djoin")
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "doskey")
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "esentutl")
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "eventcreate")
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "expand")
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "cscript")
-        If (File.Exists("C:\Windows\System32\dism.exe")) = True Then GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "dism")
+        If (File.Exists(Environment.ExpandEnvironmentVariables("%windir%\System32\dism.exe"))) = True Then GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "dism")
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "certutil")
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "choice")
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "cipher")
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "cmdkey")
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "convert")
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "arp")
-        If (File.Exists("C:\Windows\System32\bcdboot.exe")) = True Then GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "bcdboot")
+        If (File.Exists(Environment.ExpandEnvironmentVariables("%windir%\System32\bcdboot.exe"))) = True Then GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "bcdboot")
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "bcdedit")
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "certreq")
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "mem")
