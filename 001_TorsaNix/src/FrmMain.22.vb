@@ -14,12 +14,13 @@ Partial Public Class FrmMain
     End Sub
     ''' <summary>
     ''' Maps the first selected tool's label to its help page and opens it in the default browser.
-    ''' An item must be selected, or the index on SelectedItems is out of range.
+    ''' With no item selected, nothing happens.
     ''' </summary>
     Private Sub LinkLabel13_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel13.LinkClicked
         ' The match is on the whole label, lowercased, so list items must keep these exact
         ' spellings and punctuation, such as the "!" in "lucky pick!". Renaming an item in
         ' ListViewUtil silently unlinks its help page, since a label with no branch does nothing.
+        If ListViewUtil.SelectedItems.Count = 0 Then Exit Sub
         If ListViewUtil.SelectedItems(0).Text.ToLower = "command prompt" Then
             Process.Start("http://tweaks.example/utilities/commandprompt.html")
         ElseIf ListViewUtil.SelectedItems(0).Text.ToLower = "music files" Then
@@ -127,7 +128,7 @@ Partial Public Class FrmMain
             Process.Start("http://blog.tweaks.example/")
         ElseIf ListViewUtil.SelectedItems(0).Text.ToLower = "take own" Then
             Process.Start("http://tweaks.example/cmd/takeown.html")
-        ElseIf ListViewUtil.SelectedItems(0).Text.ToLower = "take own" Then
+        ElseIf ListViewUtil.SelectedItems(0).Text.ToLower = "subst" Then
             Process.Start("http://tweaks.example/cmd/subst.html")
 
         End If
