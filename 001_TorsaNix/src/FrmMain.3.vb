@@ -71,9 +71,10 @@ Partial Public Class FrmMain
                 If My.Computer.Registry.GetValue(MySubKey, MyValueName, Nothing) = MyValueData Then
                 End If
             Catch ex As Exception
-                ' Matching is by exact message text, so only that wording triggers the reset. Any
-                ' other exception is caught and ignored, and loading carries on.
-                If ex.Message = "Registry key name must start with a valid base key name." Then
+                ' Matching is by exception type, so a stored key name that is invalid triggers the
+                ' reset; a slot with no key name does not. Any other exception is caught and
+                ' ignored, and loading carries on.
+                If TypeOf ex Is ArgumentException AndAlso MySubKey IsNot Nothing Then
                     MessageBox.Show("Error: Invalid Registry Key Set. My Tweaker will Reset.", "Winbubble 1.70", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     ' A reset deletes the whole saved tweak list, so loading stops here instead of
                     ' continuing with broken data.
@@ -110,10 +111,9 @@ Partial Public Class FrmMain
                         ChkMyTweaker1.CheckState = CheckState.Unchecked
                     End If
                 ElseIf MyValueData = "" And MyValueName <> "(Default)" Then
-                    ' When no data is stored, slots 1 to 3 tick the box if the key's default value
-                    ' equals the stored value name. Slots 4 to 6 use a different test in this
-                    ' case.
-                    If My.Computer.Registry.GetValue(MySubKey, Nothing, Nothing) = MyValueName Then
+                    ' When no data is stored, the box is ticked whenever the named value exists,
+                    ' as in slots 4 to 6.
+                    If My.Computer.Registry.GetValue(MySubKey, MyValueName, Nothing) IsNot Nothing Then
                         ChkMyTweaker1.CheckState = CheckState.Checked
                     Else
                         ChkMyTweaker1.CheckState = CheckState.Unchecked
@@ -146,7 +146,7 @@ Partial Public Class FrmMain
                         ChkMyTweaker2.CheckState = CheckState.Unchecked
                     End If
                 ElseIf MyValueData = "" And MyValueName <> "(Default)" Then
-                    If My.Computer.Registry.GetValue(MySubKey, Nothing, Nothing) = MyValueName Then
+                    If My.Computer.Registry.GetValue(MySubKey, MyValueName, Nothing) IsNot Nothing Then
                         ChkMyTweaker2.CheckState = CheckState.Checked
                     Else
                         ChkMyTweaker2.CheckState = CheckState.Unchecked
@@ -175,7 +175,7 @@ Partial Public Class FrmMain
                         ChkMyTweaker3.CheckState = CheckState.Unchecked
                     End If
                 ElseIf MyValueData = "" And MyValueName <> "(Default)" Then
-                    If My.Computer.Registry.GetValue(MySubKey, Nothing, Nothing) = MyValueName Then
+                    If My.Computer.Registry.GetValue(MySubKey, MyValueName, Nothing) IsNot Nothing Then
                         ChkMyTweaker3.CheckState = CheckState.Checked
                     Else
                         ChkMyTweaker3.CheckState = CheckState.Unchecked
