@@ -88,6 +88,7 @@ Partial Public Class FrmMain
                         regKey.DeleteValue(valueName, False)
                     End If
                 Next
+                regKey.Close()
             End If
         Catch ex As Exception
 
@@ -165,7 +166,10 @@ Partial Public Class FrmMain
             ' it is.
             IHandle = ExtractIcon(Me.Handle.ToInt32, StrIconFile, IntIconIndex)
             If IHandle > 0 Then
-                Me.PctIcon4.Image = Icon.FromHandle(New System.IntPtr(IHandle)).ToBitmap
+                Using Ico As Icon = Icon.FromHandle(New System.IntPtr(IHandle))
+                    Me.PctIcon4.Image = Ico.ToBitmap
+                End Using
+                DestroyIcon(New System.IntPtr(IHandle))
             End If
         Else
 
@@ -182,7 +186,10 @@ Partial Public Class FrmMain
                 IHandle = ExtractIcon(Me.Handle.ToInt32, Environment.GetFolderPath(System.Environment.SpecialFolder.System) & "\imageres.dll", 27)
             End If
             If IHandle > 0 Then
-                Me.PctIcon4.Image = Icon.FromHandle(New System.IntPtr(IHandle)).ToBitmap
+                Using Ico As Icon = Icon.FromHandle(New System.IntPtr(IHandle))
+                    Me.PctIcon4.Image = Ico.ToBitmap
+                End Using
+                DestroyIcon(New System.IntPtr(IHandle))
             End If
         End If
         'PctIcon4
@@ -499,11 +506,12 @@ Partial Public Class FrmMain
                     StrIconFile = Mid(StrIconFile, 1, InStr(StrIconFile, ",", CompareMethod.Text) - 1)
                     StrIconFile = StrIconFile.Replace(Chr(34), "")
                     Environment.GetFolderPath(System.Environment.SpecialFolder.System)
-                    ' Replace is case-sensitive, so only the lowercase forms
-                    ' "%systemroot%\system32" and "%programfiles%" are expanded, and only when the
-                    ' value contains a comma.
+                    ' Replace is case-sensitive, so it handles only the lowercase forms
+                    ' "%systemroot%\system32" and "%programfiles%"; any remaining environment
+                    ' variables are then expanded in any case, only when the value contains a comma.
                     StrIconFile = StrIconFile.Replace("%SystemRoot%\System32".ToLower, Environment.GetFolderPath(System.Environment.SpecialFolder.System).ToLower)
                     StrIconFile = StrIconFile.Replace("%ProgramFiles%".ToLower, Environment.GetFolderPath(System.Environment.SpecialFolder.ProgramFiles).ToLower)
+                    StrIconFile = Environment.ExpandEnvironmentVariables(StrIconFile)
                 Else
                     IntIconIndex = 0
                 End If
@@ -512,10 +520,13 @@ Partial Public Class FrmMain
                 IHandle = ExtractIcon(Me.Handle.ToInt32, StrIconFile, IntIconIndex)
                 If IHandle > 0 Then
                     Try
-                        Me.PictureBox1.Image = Icon.FromHandle(New System.IntPtr(IHandle)).ToBitmap
+                        Using Ico As Icon = Icon.FromHandle(New System.IntPtr(IHandle))
+                            Me.PictureBox1.Image = Ico.ToBitmap
+                        End Using
                     Catch ex As Exception
                         MessageBox.Show("Error: " & StrIconFile, "WinBubbles", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try
+                    DestroyIcon(New System.IntPtr(IHandle))
                 End If
                 ' The label always shows the parsed "path,index", even when no icon was extracted.
                 lblFtypeicon.Text = StrIconFile & "," & IntIconIndex.ToString
