@@ -68,6 +68,7 @@ Partial Public Class FrmMain
             Next
         End If
 
+        If Not (regkey Is Nothing) Then regkey.Close()
         ' In this source the value names themselves are ProgIDs.
         regkey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\FileExts\" & CbFileType2.Text & "\OpenWithProgids", True)
         Dim cr3 As Integer = 0
@@ -81,6 +82,7 @@ Partial Public Class FrmMain
                 regValuelexa = Registry.GetValue("HKEY_CLASSES_ROOT\" & RVN & "\shell\Open\command", vbNullString, Nothing)
                 regValueplay = Registry.GetValue("HKEY_CLASSES_ROOT\" & RVN & "\shell\Play\command", vbNullString, Nothing)
                 cr3 = 0
+                alexa = False
                 ' A ProgID is dropped if either command line contains the name of any program
                 ' already listed. For example, the command "C:\Apps\app.exe" "%1" contains
                 ' "app.exe", so that ProgID counts as already shown. Both strings are lowercased
@@ -120,12 +122,13 @@ Partial Public Class FrmMain
             Next
         End If
         Dim cr2 As Integer = 0
+        If Not (regkey Is Nothing) Then regkey.Close()
         ' Machine-wide OpenWithList for the trimmed extension. Here the programs are subkeys, not
         ' values.
         regkey = My.Computer.Registry.ClassesRoot.OpenSubKey(CbFileType2.Text.Trim & "\OpenWithList", True)
         If Not (regkey Is Nothing) Then
             For Each MRS As String In regkey.GetSubKeyNames()
-                Dim DontAdd2 As Boolean
+                Dim DontAdd2 As Boolean = False
                 ' First pass: the name is a duplicate if it equals an existing item, ignoring
                 ' case.
                 For cr2 = 0 To LstContextMenu.Items.Count - 1
@@ -160,6 +163,7 @@ Partial Public Class FrmMain
         End If
         cr2 = 0
 
+        If Not (regkey Is Nothing) Then regkey.Close()
         ' Duplicates here are detected by comparing the result of GetOpenWithCommand for both
         ' names, not the names themselves.
         regkey = My.Computer.Registry.ClassesRoot.OpenSubKey(CbFileType2.Text & "\OpenWithProgids", True)
@@ -198,6 +202,7 @@ Partial Public Class FrmMain
         ' Only these three extensions also pull from the shared text association list. Entries
         ' from it are deduplicated by name but not checked against Applications.
         If CbFileType2.Text.Trim.ToLower = ".txt" Or CbFileType2.Text.Trim.ToLower = ".xml" Or CbFileType2.Text.Trim.ToLower = ".ini" Then
+            If Not (regkey Is Nothing) Then regkey.Close()
             regkey = My.Computer.Registry.ClassesRoot.OpenSubKey("SystemFileAssociations\text\OpenWithList", True)
             If Not (regkey Is Nothing) Then
                 For Each MRS As String In regkey.GetSubKeyNames()
@@ -220,6 +225,7 @@ Partial Public Class FrmMain
                 Next
             End If
         End If
+        If Not (regkey Is Nothing) Then regkey.Close()
         regkey = Nothing
         ' Releases the Applications key opened at the start of the handler.
         regkeyAPP.Close()
@@ -277,11 +283,11 @@ Partial Public Class FrmMain
                     My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\" & lblGuid.Text & "\DefaultIcon", Nothing, TxtIcon.Text, RegistryValueKind.String)
                 End If
             End If
-            ' The tooltip is stored as the InfoTip value under the DefaultIcon subkey.
-            If TxtToolTip.Text.Trim <> "" Then My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\" & lblGuid.Text & "\DefaultIcon", "InfoTip", TxtToolTip.Text, RegistryValueKind.String)
+            ' The tooltip is stored as the InfoTip value under the CLSID key.
+            If TxtToolTip.Text.Trim <> "" Then My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\" & lblGuid.Text, "InfoTip", TxtToolTip.Text, RegistryValueKind.String)
 
             'Also register the new Guid if the TxtIcon.Text is not empty
-            If TxtIcon.Text.Trim <> "" Then
+            If TxtIcon.Text.Trim <> "" AndAlso lblGuid.Text = guID Then
                 My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\" & guID, Nothing, TxtName.Text, RegistryValueKind.String)
                 My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\" & guID & "\Shell\Open\command", Nothing, TxtFileFolder.Text, RegistryValueKind.String)
             End If
@@ -432,6 +438,7 @@ Partial Public Class FrmMain
                 If Not (My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Policies\Microsoft\Windows\System", "UseOEMBackground", Nothing) Is Nothing) Then
                     Dim Regkey As Microsoft.Win32.RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey("Software\Policies\Microsoft\Windows\System", True)
                     Regkey.DeleteValue("UseOEMBackground", False)
+                    Regkey.Close()
                 End If
             End If
         Catch ex As Exception
@@ -459,10 +466,12 @@ Partial Public Class FrmMain
                         ConvertImages(imgcc, OpenFileDg.FileName, GetFInfo.Length, 0)
                         CheckAndResizeAgain(imgcc.ToString)
                     Else
-                        imgcc += 1
+                        Do
+                            imgcc += 1
+                        Loop While System.IO.File.Exists(Mid(Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(Environment.GetFolderPath(Environment.SpecialFolder.System), "\system")) & "Globalization\MCT\logonbackgrounds\" & imgcc & ".jpg")
                         ' The Windows folder is derived from the System folder path. For
                         ' "C:\Windows\system32", InStr finds "\system" at position 11, and Mid(…,
-                        ' 1, 11) gives "C:\Windows\". With imgcc now 1, the target becomes
+                        ' 1, 11) gives "C:\Windows\". With imgcc at the first unused number, such as 1, the target becomes
                         ' C:\Windows\Globalization\MCT\logonbackgrounds\1.jpg. File.Copy without
                         ' overwrite throws if that name already exists, and the error is shown in
                         ' the message box.
