@@ -96,11 +96,13 @@ Partial Public Class FrmMain
             '-----------------------------
             Try
                 Dim thisIcon As Icon = Icon.FromHandle(handle)
-                ImageIcon.Images.Add(thisIcon)
+                Imagelst.Images.Add(thisIcon)
                 nIconCount = Imagelst.Images.Count - 1
             Catch ex As Exception
                 MessageBox.Show("Error: " & ex.Message, "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Return False
+            Finally
+                DestroyIcon(handle)
             End Try
 
             ' The item points at the last image in the list, which is the icon added above.
