@@ -49,13 +49,15 @@ Partial Public Class FrmMain
                     ' "WinFlogTurnOff.exe" is 18 characters, so cutting 18 leaves the source
                     ' folder with its trailing backslash, e.g. "C:\X\WinFlogTurnOff.exe" gives
                     ' "C:\X\".
+                    If Not File.Exists(Mid(RegPath, 1, Len(RegPath) - 18) & "WinFlog.exe") Then Return False
+                    Directory.CreateDirectory(AppDomain.CurrentDomain.BaseDirectory & "Addons")
                     FileCopy(Mid(RegPath, 1, Len(RegPath) - 18) & "WinFlog.exe", AppDomain.CurrentDomain.BaseDirectory & "Addons\WinFlog.exe")
                     FileCopy(Mid(RegPath, 1, Len(RegPath) - 18) & "WinFlogTurnOff.exe", AppDomain.CurrentDomain.BaseDirectory & "Addons\WinFlogTurnOff.exe")
+                    FindWinFlog = True
                     If File.Exists(Mid(RegPath, 1, Len(RegPath) - 18) & "ControlCD.exe") = True Then
                         FileCopy(Mid(RegPath, 1, Len(RegPath) - 18) & "ControlCD.exe", AppDomain.CurrentDomain.BaseDirectory & "Addons\ControlCD.exe")
-                        ' The result turns True only if ControlCD.exe or WinFlogmiddlemouse.exe
-                        ' exists at the source; copying just the two required programs leaves it
-                        ' False.
+                        ' The result is already True once the two required programs are copied;
+                        ' copying ControlCD.exe or WinFlogmiddlemouse.exe keeps it True.
                         FindWinFlog = True
                     End If
                     If File.Exists(Mid(RegPath, 1, Len(RegPath) - 18) & "WinFlogmiddlemouse.exe") = True Then
