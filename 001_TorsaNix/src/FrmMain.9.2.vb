@@ -169,6 +169,7 @@ Partial Public Class FrmMain
                         ' ToBitmap copies the icon into a Bitmap for the picture box. A zero
                         ' result leaves the previous image in place.
                         PctIcon5.Image = System.Drawing.Icon.FromHandle(New System.IntPtr(GetIcon)).ToBitmap
+                        DestroyIcon(New System.IntPtr(GetIcon))
                     End If
 
                     GetIcon = 0
@@ -201,6 +202,7 @@ Partial Public Class FrmMain
                         ' documents, 6 for pictures, 7 for music, 15 for favorites, 16 for movies,
                         ' 17 for contacts and 14 for downloads.
                         PctIcon18.Image = System.Drawing.Icon.FromHandle(New System.IntPtr(GetIcon)).ToBitmap
+                        DestroyIcon(New System.IntPtr(GetIcon))
                     End If
 
                     GetIcon = 0
@@ -235,6 +237,7 @@ Partial Public Class FrmMain
                     GetIcon = ExtractIcon(Me.Handle.ToInt32, iResource, indexIcon)
                     If GetIcon > 0 Then
                         PctIcon6.Image = System.Drawing.Icon.FromHandle(New System.IntPtr(GetIcon)).ToBitmap
+                        DestroyIcon(New System.IntPtr(GetIcon))
                     End If
 
                     GetIcon = 0
@@ -270,6 +273,7 @@ Partial Public Class FrmMain
                     GetIcon = ExtractIcon(Me.Handle.ToInt32, iResource, indexIcon)
                     If GetIcon > 0 Then
                         PctIcon7.Image = System.Drawing.Icon.FromHandle(New System.IntPtr(GetIcon)).ToBitmap
+                        DestroyIcon(New System.IntPtr(GetIcon))
                     End If
 
                     GetIcon = 0
@@ -301,6 +305,7 @@ Partial Public Class FrmMain
                     GetIcon = ExtractIcon(Me.Handle.ToInt32, iResource, indexIcon)
                     If GetIcon > 0 Then
                         PctIcon15.Image = System.Drawing.Icon.FromHandle(New System.IntPtr(GetIcon)).ToBitmap
+                        DestroyIcon(New System.IntPtr(GetIcon))
                     End If
 
                     GetIcon = 0
@@ -336,6 +341,7 @@ Partial Public Class FrmMain
                     GetIcon = ExtractIcon(Me.Handle.ToInt32, iResource, indexIcon)
                     If GetIcon > 0 Then
                         PctIcon16.Image = System.Drawing.Icon.FromHandle(New System.IntPtr(GetIcon)).ToBitmap
+                        DestroyIcon(New System.IntPtr(GetIcon))
                     End If
 
                     GetIcon = 0
@@ -367,6 +373,7 @@ Partial Public Class FrmMain
                     GetIcon = ExtractIcon(Me.Handle.ToInt32, iResource, indexIcon)
                     If GetIcon > 0 Then
                         PctIcon17.Image = System.Drawing.Icon.FromHandle(New System.IntPtr(GetIcon)).ToBitmap
+                        DestroyIcon(New System.IntPtr(GetIcon))
                     End If
 
                     GetIcon = 0
@@ -397,6 +404,7 @@ Partial Public Class FrmMain
                     GetIcon = ExtractIcon(Me.Handle.ToInt32, iResource, indexIcon)
                     If GetIcon > 0 Then
                         PctIcon14.Image = System.Drawing.Icon.FromHandle(New System.IntPtr(GetIcon)).ToBitmap
+                        DestroyIcon(New System.IntPtr(GetIcon))
                     End If
 
                     GetIcon = 0
@@ -456,7 +464,7 @@ Partial Public Class FrmMain
             PictureStream.Close()
 
         Catch ex As Exception
-            MessageBox.Show("Error: " & ex.Message, "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Throw
         End Try
     End Sub
     Private Sub Button4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button4.Click
@@ -465,7 +473,7 @@ Partial Public Class FrmMain
             ' The preset name and filter limit the dialog to .bub icon pack files.
             SaveFileDg.FileName = "*.bub"
             SaveFileDg.Filter = "WinBubble Icon Pack|*.bub"
-            SaveFileDg.ShowDialog()
+            If SaveFileDg.ShowDialog() <> DialogResult.OK Then Exit Sub
             If SaveFileDg.FileName <> "" Then
                 Call SaveBub(SaveFileDg.FileName)
                 MessageBox.Show("Success!", "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Information)
