@@ -27,6 +27,7 @@ Public Class MyTweaker
                 TxtKey2.Focus()
                 Exit Sub
             End If
+            Dim badKey As TextBox = TxtKey1
             Try
                 ' Both branches are empty. The call matters only because GetValue throws when the
                 ' path does not begin with a valid hive name, which the Catch below detects.
@@ -36,6 +37,7 @@ Public Class MyTweaker
 
                 End If
                 If ChkUnchecked.CheckState = CheckState.Unchecked Then
+                    badKey = TxtKey2
                     If My.Computer.Registry.GetValue(TxtKey2.Text, vbNullString, Nothing) IsNot Nothing Then
 
                     Else
@@ -46,12 +48,12 @@ Public Class MyTweaker
 
             Catch ex As Exception
 
-                ' Only the exact base-key error text stops the save here. Any other exception from
-                ' the checks above is ignored and the save continues.
-                If ex.Message = "Registry key name must start with a valid base key name." Then
+                ' Only an invalid base key name (ArgumentException) stops the save here. Any other
+                ' exception from the checks above is ignored and the save continues.
+                If TypeOf ex Is ArgumentException Then
 
                     MessageBox.Show("Error: Invalid Registry Key.", "Winbubble 1.70", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                    TxtKey1.Focus()
+                    badKey.Focus()
                     Exit Sub
 
                 End If
@@ -203,17 +205,17 @@ Public Class MyTweaker
             ' Values that are not stored come back as Nothing, which leaves the fields empty.
             TxtKey1.Text = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\TorsaNix\WinBubbles\MyTweaker", "RegKey" & CBOption.SelectedIndex + 1, Nothing)
             TxtData1.Text = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\TorsaNix\WinBubbles\MyTweaker", "Data" & CBOption.SelectedIndex + 1, Nothing)
-            TxtValueData1.Text = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\TorsaNix\WinBubbles\MyTweaker", "DataValue" & CBOption.SelectedIndex + 1, Nothing)
             CbType1.Text = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\TorsaNix\WinBubbles\MyTweaker", "ValueType" & CBOption.SelectedIndex + 1, Nothing)
+            TxtValueData1.Text = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\TorsaNix\WinBubbles\MyTweaker", "DataValue" & CBOption.SelectedIndex + 1, Nothing)
             ' When no type is stored, the type falls back to the first item, DWORD.
             If CbType1.Text = "" Then CbType1.SelectedIndex = 0
             If My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\TorsaNix\WinBubbles\MyTweaker", "Unchecked" & CBOption.SelectedIndex + 1, Nothing) = "delete" Then ChkUnchecked.CheckState = CheckState.Checked
+            If My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\TorsaNix\WinBubbles\MyTweaker", "Unchecked" & CBOption.SelectedIndex + 1, Nothing) = "notdelete" Then ChkUnchecked.CheckState = CheckState.Unchecked
             TxtKey2.Text = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\TorsaNix\WinBubbles\MyTweaker", "RegKeyb" & CBOption.SelectedIndex + 1, Nothing)
             TxtData2.Text = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\TorsaNix\WinBubbles\MyTweaker", "Datab" & CBOption.SelectedIndex + 1, Nothing)
-            TxtValueData2.Text = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\TorsaNix\WinBubbles\MyTweaker", "DataValueb" & CBOption.SelectedIndex + 1, Nothing)
             CbType2.Text = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\TorsaNix\WinBubbles\MyTweaker", "ValueTypeb" & CBOption.SelectedIndex + 1, Nothing)
+            TxtValueData2.Text = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\TorsaNix\WinBubbles\MyTweaker", "DataValueb" & CBOption.SelectedIndex + 1, Nothing)
             If CbType2.Text = "" Then CbType2.SelectedIndex = 0
-            If My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\TorsaNix\WinBubbles\MyTweaker", "Unchecked" & CBOption.SelectedIndex + 1, Nothing) = "notdelete" Then ChkUnchecked.CheckState = CheckState.Unchecked
         Else
             CBOption.SelectedIndex = CBOption.Items.Count - 1
 
@@ -224,8 +226,8 @@ Public Class MyTweaker
             ' KeyDown decides whether to block the key. In DWORD mode only top-row digits, keypad
             ' digits and Backspace pass. The KeyPress that follows for the same key reads the
             ' flag.
-            If (e.KeyCode < Keys.D0 OrElse e.KeyCode > Keys.D9) AndAlso (e.KeyCode < Keys.NumPad0 OrElse e.KeyCode > Keys.NumPad9) _
-                AndAlso e.KeyCode <> Keys.Back Then
+            If ((e.KeyCode < Keys.D0 OrElse e.KeyCode > Keys.D9) AndAlso (e.KeyCode < Keys.NumPad0 OrElse e.KeyCode > Keys.NumPad9) _
+                AndAlso e.KeyCode <> Keys.Back) OrElse (e.Shift AndAlso e.KeyCode >= Keys.D0 AndAlso e.KeyCode <= Keys.D9) Then
                 numonly = True
             Else
                 numonly = False
@@ -245,8 +247,8 @@ Public Class MyTweaker
 
     Private Sub TxtValueData2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtValueData2.KeyDown
         If CbType2.SelectedIndex = 0 Then
-            If (e.KeyCode < Keys.D0 OrElse e.KeyCode > Keys.D9) AndAlso (e.KeyCode < Keys.NumPad0 OrElse e.KeyCode > Keys.NumPad9) _
-                AndAlso e.KeyCode <> Keys.Back Then
+            If ((e.KeyCode < Keys.D0 OrElse e.KeyCode > Keys.D9) AndAlso (e.KeyCode < Keys.NumPad0 OrElse e.KeyCode > Keys.NumPad9) _
+                AndAlso e.KeyCode <> Keys.Back) OrElse (e.Shift AndAlso e.KeyCode >= Keys.D0 AndAlso e.KeyCode <= Keys.D9) Then
                 numonly2 = True
             Else
                 numonly2 = False
