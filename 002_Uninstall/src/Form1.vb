@@ -66,12 +66,20 @@ Public Class Form1
         ' before the message is shown.
         Try
         If chkaddremove.Checked = True Then
-                ' If this throws, the HKCU entry below is not removed.
-                My.Computer.Registry.LocalMachine.DeleteSubKeyTree("SOFTWARE\TorsaNix\WinBubbles")
-                My.Computer.Registry.CurrentUser.DeleteSubKeyTree("Software\Microsoft\Windows\CurrentVersion\Uninstall\WinBubble")
+                ' If this throws, the HKCU entry below is still removed.
+                Try
+                    If My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\TorsaNix\WinBubbles") IsNot Nothing Then
+                        My.Computer.Registry.LocalMachine.DeleteSubKeyTree("SOFTWARE\TorsaNix\WinBubbles")
+                    End If
+                Finally
+                    If My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Uninstall\WinBubble") IsNot Nothing Then
+                        My.Computer.Registry.CurrentUser.DeleteSubKeyTree("Software\Microsoft\Windows\CurrentVersion\Uninstall\WinBubble")
+                    End If
+                End Try
         End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return
         End Try
 
         ' Shown whatever was ticked, including when nothing was.
