@@ -64,9 +64,9 @@ Partial Public Class FrmMain
 
                 End If
             Catch ex As Exception
-                ' Only this exact message triggers a reset. Any other exception is dropped, and
-                ' the slot is still read and displayed below.
-                If ex.Message = "Registry key name must start with a valid base key name." Then
+                ' Only a stored key name that is invalid triggers a reset. Any other exception is
+                ' dropped, and the slot is still read and displayed below.
+                If TypeOf ex Is ArgumentException AndAlso MyRegKey IsNot Nothing Then
                     MessageBox.Show("Error: Invalid Registry Key Set. My Tweaker will Reset.", "Winbubble 1.70", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     ' The reset clears all six slots and deletes the stored key tree, so the loop
                     ' stops instead of reading slots that are gone.
@@ -357,9 +357,9 @@ Partial Public Class FrmMain
             ' the cleared slots.
             My.Computer.Registry.LocalMachine.DeleteSubKeyTree("SOFTWARE\TorsaNix\WinBubbles\MyTweaker")
         Catch ex As Exception
-            ' A missing tree is expected after an earlier reset. Other exceptions are reported,
-            ' since the stored tweak definitions are still in place.
-            If ex.Message = "Cannot delete a subkey tree because the subkey does not exist." Then Exit Sub
+            ' A missing tree (ArgumentException) is expected after an earlier reset. Other
+            ' exceptions are reported, since the stored tweak definitions are still in place.
+            If TypeOf ex Is ArgumentException Then Exit Sub
             MessageBox.Show("Error: My Tweaker could not be reset. " & ex.Message, "Winbubble 1.70", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub

@@ -391,11 +391,12 @@ Partial Public Class FrmMain
             ' "Opt1" and stops at once.
             My.Computer.Registry.LocalMachine.DeleteSubKeyTree("SOFTWARE\TorsaNix\WinBubbles\MyTweaker")
         Catch ex As Exception
-            ' A missing key ends the method quietly. Any other exception text is also caught
-            ' without action, so the method ends the same way.
-            If ex.Message = "Cannot delete a subkey tree because the subkey does not exist." Then
+            ' A missing key (ArgumentException) ends the method quietly. Any other exception is
+            ' reported, since the stored tweak definitions are still in place.
+            If TypeOf ex Is ArgumentException Then
                 Exit Sub
             End If
+            MessageBox.Show("Error: My Tweaker could not be reset. " & ex.Message, "Winbubble 1.70", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     ''' <summary>
