@@ -443,7 +443,7 @@ Partial Public Class FrmMain
 
     ''' <summary>
     ''' Yes clears the logo path and shows the placeholder image from the icons folder. Apply is
-    ''' enabled only if that image exists. No disables Apply.
+    ''' enabled only if that image exists. No disables Apply unless other changes are pending.
     ''' </summary>
     Private Sub btnDel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDel.Click
         If MessageBox.Show("Do you want to remove the OEM Logo? Click NO to Cancel.", "WinBubble", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
@@ -453,7 +453,7 @@ Partial Public Class FrmMain
                 BtnApply.Enabled = True
             End If
         Else
-            BtnApply.Enabled = False
+            If Not BtnApply.BackColor = Color.Yellow Then BtnApply.Enabled = False
         End If
     End Sub
 
