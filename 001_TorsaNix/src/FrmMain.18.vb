@@ -201,7 +201,7 @@ Partial Public Class FrmMain
                     If OpenFileDg.CheckFileExists = True Or OpenFileDg.CheckPathExists = True Then Process.Start(OpenFileDg.FileName)
                 End If
             Catch ex3 As Exception
-
+                MessageBox.Show(ex3.Message, "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End Try
         ElseIf ListViewUtil.SelectedItems(0).Text.ToLower = "windows defender" Then
             Process.Start("C:\Program Files\Windows Defender\MSASCui.exe")

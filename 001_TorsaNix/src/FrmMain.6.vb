@@ -132,11 +132,11 @@ Partial Public Class FrmMain
     End Sub
 
     ''' <summary>
-    ''' Reveals LinkLabel13 when the list is clicked. BtnSystem_Click hides it again each time the
-    ''' list is refilled.
+    ''' Reveals LinkLabel13 when the list is clicked with an entry selected, and hides it otherwise.
+    ''' BtnSystem_Click hides it again each time the list is refilled.
     ''' </summary>
     Private Sub ListViewUtil_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListViewUtil.Click
-        If Not (ListViewUtil.SelectedItems Is Nothing) Then
+        If ListViewUtil.SelectedItems.Count > 0 Then
             LinkLabel13.Show()
         Else
             LinkLabel13.Hide()
@@ -216,13 +216,13 @@ Partial Public Class FrmMain
                     If OpenFileDg.CheckFileExists = True Or OpenFileDg.CheckPathExists = True Then
                         ' The chosen file opens in whatever program Windows has associated with
                         ' its extension. Errors, such as an extension with no associated program,
-                        ' are swallowed by the Catch block.
+                        ' are shown by the Catch block.
                         Diagnostics.Process.Start(OpenFileDg.FileName)
                     End If
                 End If
 
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message, "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End Try
         ElseIf ListViewUtil.SelectedItems(0).Text.ToLower = "dvd" Then
 
@@ -246,14 +246,14 @@ Partial Public Class FrmMain
                     End If
                 End If
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message, "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End Try
         ElseIf ListViewUtil.SelectedItems(0).Text.ToLower = "windows defender" Then
 
             Diagnostics.Process.Start("C:\Program Files\Windows Defender\MSASCui.exe")
         ElseIf ListViewUtil.SelectedItems(0).Text.ToLower = "audio cd" Then
 
-            Diagnostics.Process.Start("wmplayer", "/device:audio cd")
+            Diagnostics.Process.Start("wmplayer", "/device:AudioCD")
         ElseIf ListViewUtil.SelectedItems(0).Text.ToLower = "screenshot" Then
             ' CaptureScreen runs before Background is read, so the picture box shows and saves the
             ' newest capture. The file goes straight to the root of drive C, and the message box
