@@ -156,10 +156,9 @@ Partial Public Class FrmMain
             Exit Sub
         End If
         If ListViewUtil.SelectedItems(0).Text.ToLower = "local users and groups" Then
-            ' Unlike the other branches, this one passes a full path to the snap-in under the
-            ' en-US resource folder instead of a bare name. The entry was added as "Local Users
-            ' And Groups".
-            Process.Start("C:\Windows\System32\en-US\lusrmgr.msc")
+            ' This branch opens the snap-in by name, like the others. The entry was added as
+            ' "Local Users And Groups".
+            Process.Start("lusrmgr.msc")
             Exit Sub
         End If
         If ListViewUtil.SelectedItems(0).Text.ToLower = "calculator" Then
@@ -427,8 +426,6 @@ Partial Public Class FrmMain
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "finger")
         'netstat
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "netstat")
-        'netstat
-        GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "netstat")
         'at
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "at")
         'Net
@@ -456,10 +453,9 @@ Partial Public Class FrmMain
         'Typeperf
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "typeperf")
         'tzutil
-        If System.IO.File.Exists("C:\Windows\System32\tzutil.exe") = True Then
-            ' The existence test looks at the fixed path C:\Windows\System32, while the icon path
-            ' is written with %windir%. The entry is added only when the file is there, and it
-            ' uses the cmd.exe icon.
+        If System.IO.File.Exists(Environment.ExpandEnvironmentVariables("%windir%\System32\tzutil.exe")) = True Then
+            ' The existence test looks in %windir%\System32, like the icon path. The entry is
+            ' added only when the file is there, and it uses the cmd.exe icon.
             GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "tzutil")
         End If
         'Tzsync
@@ -471,12 +467,12 @@ Partial Public Class FrmMain
         'schtasks
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "schtasks")
         'sdclt
-        If System.IO.File.Exists("C:\Windows\System32\sdclt.exe") = True Then
-            ' Same pattern: sdclt is listed only when its program exists in C:\Windows\System32.
+        If System.IO.File.Exists(Environment.ExpandEnvironmentVariables("%windir%\System32\sdclt.exe")) = True Then
+            ' Same pattern: sdclt is listed only when its program exists in %windir%\System32.
             GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "sdclt")
         End If
         'nltest
-        If System.IO.File.Exists("C:\Windows\System32\nltest.exe") = True Then
+        If System.IO.File.Exists(Environment.ExpandEnvironmentVariables("%windir%\System32\nltest.exe")) = True Then
             ' nltest is checked the same way, so on a system without it the list has one entry
             ' fewer and the later entries move up.
             GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "nltest")
@@ -504,17 +500,17 @@ Partial Public Class FrmMain
         ' Gpresult
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "gpresult")
         ' Hwrcomp
-        If System.IO.File.Exists("C:\Windows\System32\hwrcomp.exe") = True Then
+        If System.IO.File.Exists(Environment.ExpandEnvironmentVariables("%windir%\System32\hwrcomp.exe")) = True Then
             ' hwrcomp is checked on its own, so it can appear with or without hwrreg.
             GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "hwrcomp")
         End If
         ' Hwrreg
-        If System.IO.File.Exists("C:\Windows\System32\hwrreg.exe") = True Then
+        If System.IO.File.Exists(Environment.ExpandEnvironmentVariables("%windir%\System32\hwrreg.exe")) = True Then
             ' hwrreg has a separate existence test from hwrcomp above.
             GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "hwrreg")
         End If
         ' Djoin
-        If System.IO.File.Exists("C:\Windows\System32\djoin.exe") = True Then
+        If System.IO.File.Exists(Environment.ExpandEnvironmentVariables("%windir%\System32\djoin.exe")) = True Then
             ' djoin is listed only when djoin.exe is found. The next entries are added whether or
             ' not it was.
             GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "djoin")
@@ -530,7 +526,7 @@ Partial Public Class FrmMain
         'Cscript
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "cscript")
         'dism
-        If System.IO.File.Exists("C:\Windows\System32\dism.exe") = True Then
+        If System.IO.File.Exists(Environment.ExpandEnvironmentVariables("%windir%\System32\dism.exe")) = True Then
             ' Each existence check affects only its own entry, so the entries after dism keep
             ' their order either way.
             GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "dism")
@@ -548,7 +544,7 @@ Partial Public Class FrmMain
         'Arp
         GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "arp")
         'Bcdboot
-        If System.IO.File.Exists("C:\Windows\System32\bcdboot.exe") = True Then
+        If System.IO.File.Exists(Environment.ExpandEnvironmentVariables("%windir%\System32\bcdboot.exe")) = True Then
             ' bcdboot is checked for existence, but bcdedit, added right after it, is always
             ' listed.
             GetIconFromFile(ImageIcon, ListViewUtil, "%windir%\system32\cmd.exe", 0, "bcdboot")
