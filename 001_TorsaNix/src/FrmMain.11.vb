@@ -62,6 +62,7 @@ Partial Public Class FrmMain
                             My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("Directory\Background\shell\" & LstContextMenu.SelectedItem)
                         End If
                     Catch ex As Exception
+                        Throw
                     End Try
                     BtnContextComp_Click(BtnContextDesktop, System.EventArgs.Empty)
                     MessageBox.Show("Selected Context Menu item has been removed.", "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -69,6 +70,7 @@ Partial Public Class FrmMain
                     Try
                         My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("CLSID\{F02C1A0D-BE21-4350-88B0-7367FC96EF3C}\shell\" & LstContextMenu.SelectedItem)
                     Catch ex As Exception
+                        Throw
                     End Try
                     BtnContextComp_Click(BtnContextNetwork, System.EventArgs.Empty)
                     MessageBox.Show("Selected Context Menu item has been removed.", "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -76,6 +78,7 @@ Partial Public Class FrmMain
                     Try
                         My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("Directory\shell\" & LstContextMenu.SelectedItem)
                     Catch ex As Exception
+                        Throw
                     End Try
                     BtnContextComp_Click(BtnContextStartMenu, System.EventArgs.Empty)
                     MessageBox.Show("Selected Context Menu item has been removed.", "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -83,6 +86,7 @@ Partial Public Class FrmMain
                     Try
                         My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("*\shell\" & LstContextMenu.SelectedItem)
                     Catch ex As Exception
+                        Throw
                     End Try
                     BtnContextComp_Click(BtnContextExplorerAllfiles, System.EventArgs.Empty)
                     MessageBox.Show("Selected Context Menu item has been removed.", "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -90,6 +94,7 @@ Partial Public Class FrmMain
                     Try
                         My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("drive\shell\" & LstContextMenu.SelectedItem)
                     Catch ex As Exception
+                        Throw
                     End Try
                     BtnContextComp_Click(BtnContextDisk, System.EventArgs.Empty)
                     MessageBox.Show("Selected Context Menu item has been removed.", "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Information)
