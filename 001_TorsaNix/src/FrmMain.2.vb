@@ -57,7 +57,7 @@ Partial Public Class FrmMain
                 Catch ex As Exception
                 End Try
             ElseIf sender Is BtnIcondefault18 Then
-                RestoreDesktopIni(Mid(Environment.GetFolderPath(Environment.SpecialFolder.MyMusic), 1, Len(Environment.GetFolderPath(Environment.SpecialFolder.MyMusic)) - 5) + "\Desktop\Desktop.ini", "desktop")
+                RestoreDesktopIni(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) + "\Desktop\Desktop.ini", "desktop")
                 If Restore2 = 0 Then
                     MessageBox.Show("IMPORTANT: Please Restart your Computer", "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
@@ -131,9 +131,9 @@ Partial Public Class FrmMain
                 End If
                 CmdBrowseIcon6.Tag = ""
             ElseIf sender Is BtnIcondefault16 Then
-                ' Same five-character trim of the Music path as the Desktop branch, giving
+                ' The user profile folder, as in the Desktop branch, giving
                 ' "<profile>\Videos\Desktop.ini".
-                RestoreDesktopIni(Mid(Environment.GetFolderPath(Environment.SpecialFolder.MyMusic), 1, Len(Environment.GetFolderPath(Environment.SpecialFolder.MyMusic)) - 5) + "\Videos\Desktop.ini", "movies")
+                RestoreDesktopIni(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) + "\Videos\Desktop.ini", "movies")
                 If Restore2 = 0 Then
                     MessageBox.Show("IMPORTANT: Please Restart your Computer", "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
@@ -222,9 +222,9 @@ Partial Public Class FrmMain
             ' A second If chain. Since a sender matches at most one button, only the branch for
             ' that button runs across both chains.
             If sender Is BtnIcondefault17 Then
-                ' Same five-character trim of the Music path, giving
+                ' The user profile folder, giving
                 ' "<profile>\Contacts\Desktop.ini".
-                RestoreDesktopIni(Mid(Environment.GetFolderPath(Environment.SpecialFolder.MyMusic), 1, Len(Environment.GetFolderPath(Environment.SpecialFolder.MyMusic)) - 5) + "\Contacts\Desktop.ini", "contacts")
+                RestoreDesktopIni(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) + "\Contacts\Desktop.ini", "contacts")
                 If Restore2 = 0 Then
                     MessageBox.Show("IMPORTANT: Please Restart your Computer", "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
@@ -250,9 +250,9 @@ Partial Public Class FrmMain
                 End If
                 CmdBrowseIcon7.Tag = ""
             ElseIf sender Is BtnIcondefault14 Then
-                ' Same five-character trim of the Music path, giving
+                ' The user profile folder, giving
                 ' "<profile>\Downloads\Desktop.ini".
-                RestoreDesktopIni(Mid(Environment.GetFolderPath(Environment.SpecialFolder.MyMusic), 1, Len(Environment.GetFolderPath(Environment.SpecialFolder.MyMusic)) - 5) + "\Downloads\Desktop.ini", "downloads")
+                RestoreDesktopIni(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) + "\Downloads\Desktop.ini", "downloads")
                 If Restore2 = 0 Then
                     MessageBox.Show("IMPORTANT: Please Restart your Computer", "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else

@@ -24,8 +24,8 @@ Partial Public Class FrmMain
     ''' desktop.ini and keyword. The path is kept in the button's Tag, which SaveBub exports.
     ''' </summary>
     Private Sub SetBrowseIcon(ByVal sender As Object, ByVal IconPath As String)
-        ' The user profile: the Music folder less "\Music", as the reset branches take it.
-        Dim Profile As String = Mid(Environment.GetFolderPath(Environment.SpecialFolder.MyMusic), 1, Len(Environment.GetFolderPath(Environment.SpecialFolder.MyMusic)) - 5)
+        ' The user profile, as the reset branches take it.
+        Dim Profile As String = Environment.GetFolderPath(Environment.SpecialFolder.UserProfile)
         Try
             If sender Is CmdBrowseIcon1 Then
                 My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\Applications\Explorer.exe\Drives\C\DefaultIcon", Nothing, IconPath)
