@@ -120,7 +120,7 @@ Public Class ToolsTests
                  win.BtnSet.PerformClick()
                  Dim clsid = "HKEY_CLASSES_ROOT\CLSID\" & Registry.CurrentUser.OpenSubKey(Place.Substring(18)).GetSubKeyNames().Single()
                  Assert.Equal(calc, Registry.GetValue(clsid & "\Shell\Open\command", "", Nothing))
-                 Assert.Equal("Adds up", Registry.GetValue(clsid & "\DefaultIcon", "InfoTip", Nothing))
+                 Assert.Equal("Adds up", Registry.GetValue(clsid, "InfoTip", Nothing))
                  win.ChkIE.Checked = True
                  win.ChkWinbubble.Checked = True
                  win.Button14.PerformClick()

@@ -88,8 +88,8 @@ Public Class FrmMyComputer
             If TxtIcon.Text.Trim <> "" And TxtIcon.Text.Trim.ToLower <> "(default)" Then
                 My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\" & MyGuid & "\DefaultIcon", Nothing, TxtIcon.Text, RegistryValueKind.String)
             End If
-            ' The tooltip is stored as the InfoTip value under the DefaultIcon subkey.
-            If TxtToolTip.Text.Trim <> "" Then My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\" & MyGuid & "\DefaultIcon", "InfoTip", TxtToolTip.Text, RegistryValueKind.String)
+            ' The tooltip is stored as the InfoTip value under the CLSID key.
+            If TxtToolTip.Text.Trim <> "" Then My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\" & MyGuid, "InfoTip", TxtToolTip.Text, RegistryValueKind.String)
             LoadList()
         Catch ex As System.Exception
             ' Writes made before a failure stay in place.
