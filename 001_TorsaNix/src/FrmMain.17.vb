@@ -539,7 +539,7 @@ Partial Public Class FrmMain
                         ' has "\system" at position 11, so Mid gives C:\Windows\ and the target is
                         ' C:\Windows\Globalization\MCT\logonbackgrounds\1.jpg. If "\system" is not
                         ' found, InStr returns 0 and the path becomes relative.
-                        File.Copy(OpenFileDg.FileName, Mid(System.Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(System.Environment.GetFolderPath(Environment.SpecialFolder.System), "\system")) + "Globalization\" + "MCT\" + "logonbackgrounds\" & imgcc & ".jpg")
+                        File.Copy(OpenFileDg.FileName, Mid(System.Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(System.Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)) + "Globalization\" + "MCT\" + "logonbackgrounds\" & imgcc & ".jpg")
                     End If
                 End If
 

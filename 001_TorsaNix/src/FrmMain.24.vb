@@ -205,7 +205,7 @@ Partial Public Class FrmMain
     ''' </summary>
     Private Sub ConvertImages(ByVal outName As String, ByVal source As String, ByVal length As Long, ByVal mode As Integer)
         Try
-            Dim Target As String = Mid(Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Binary)) & "Globalization\MCT\logonbackgrounds\" & outName & ".jpg"
+            Dim Target As String = Mid(Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)) & "Globalization\MCT\logonbackgrounds\" & outName & ".jpg"
             Dim Quality As New EncoderParameters(1)
             Quality.Param(0) = New EncoderParameter(Encoder.Quality, CLng(Math.Max(5, Math.Min(75, 249000L * 75 \ Math.Max(length, 1)))))
             Dim Jpeg As ImageCodecInfo = Array.Find(ImageCodecInfo.GetImageEncoders, Function(c) c.FormatID = ImageFormat.Jpeg.Guid)

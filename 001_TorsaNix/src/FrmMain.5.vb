@@ -468,14 +468,14 @@ Partial Public Class FrmMain
                     Else
                         Do
                             imgcc += 1
-                        Loop While System.IO.File.Exists(Mid(Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(Environment.GetFolderPath(Environment.SpecialFolder.System), "\system")) & "Globalization\MCT\logonbackgrounds\" & imgcc & ".jpg")
+                        Loop While System.IO.File.Exists(Mid(Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)) & "Globalization\MCT\logonbackgrounds\" & imgcc & ".jpg")
                         ' The Windows folder is derived from the System folder path. For
                         ' "C:\Windows\system32", InStr finds "\system" at position 11, and Mid(…,
                         ' 1, 11) gives "C:\Windows\". With imgcc at the first unused number, such as 1, the target becomes
                         ' C:\Windows\Globalization\MCT\logonbackgrounds\1.jpg. File.Copy without
                         ' overwrite throws if that name already exists, and the error is shown in
                         ' the message box.
-                        System.IO.File.Copy(OpenFileDg.FileName, Mid(Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(Environment.GetFolderPath(Environment.SpecialFolder.System), "\system")) & "Globalization\MCT\logonbackgrounds\" & imgcc & ".jpg")
+                        System.IO.File.Copy(OpenFileDg.FileName, Mid(Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)) & "Globalization\MCT\logonbackgrounds\" & imgcc & ".jpg")
                     End If
                 End If
             End If
