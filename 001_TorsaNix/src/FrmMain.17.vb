@@ -533,7 +533,9 @@ Partial Public Class FrmMain
 
                         CheckAndResizeAgain(imgcc.ToString)
                     Else
-                        imgcc += 1
+                        Do
+                            imgcc += 1
+                        Loop While File.Exists(Mid(System.Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(System.Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)) + "Globalization\" + "MCT\" + "logonbackgrounds\" & imgcc & ".jpg")
                         ' The Windows folder is cut from the System folder path up to and
                         ' including the backslash before "system". Example: C:\Windows\system32
                         ' has "\system" at position 11, so Mid gives C:\Windows\ and the target is
