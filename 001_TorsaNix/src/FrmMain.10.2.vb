@@ -80,6 +80,7 @@ Partial Public Class FrmMain
             rn = ExtractIcon(Me.Handle.ToInt32, StrIcon, intIconid)
             If rn > 0 = True Then
                 PctIcon1.Image = System.Drawing.Icon.FromHandle(rn).ToBitmap
+                DestroyIcon(New IntPtr(rn))
             End If
         Else
             ' Used only when drive C has no DefaultIcon override under
@@ -88,6 +89,7 @@ Partial Public Class FrmMain
             Try
                 If rn > 0 = True Then
                     PctIcon1.Image = System.Drawing.Icon.FromHandle(rn).ToBitmap
+                    DestroyIcon(New IntPtr(rn))
                 End If
             Catch ex As Exception
 
@@ -110,6 +112,7 @@ Partial Public Class FrmMain
             rn = ExtractIcon(Me.Handle.ToInt32, StrIcon, intIconid)
             If rn > 0 = True Then
                 PctIcon3.Image = System.Drawing.Icon.FromHandle(rn).ToBitmap
+                DestroyIcon(New IntPtr(rn))
             End If
         Else
             ' Each branch checks the drive type again. When no listed code matches, the box is
@@ -136,6 +139,7 @@ Partial Public Class FrmMain
 
             If rn > 0 = True Then
                 PctIcon3.Image = System.Drawing.Icon.FromHandle(rn).ToBitmap
+                DestroyIcon(New IntPtr(rn))
             End If
         End If
         ' The drive-type chain below has no clearing branch. With rn reset and no code matching,
@@ -155,6 +159,7 @@ Partial Public Class FrmMain
             rn = ExtractIcon(Me.Handle.ToInt32, StrIcon, intIconid)
             If rn > 0 = True Then
                 PctIcon4.Image = System.Drawing.Icon.FromHandle(rn).ToBitmap
+                DestroyIcon(New IntPtr(rn))
             End If
         Else
             If GetDriveType(Mid(Me.CbDriveIcon.Text, 1, 2)) = 3 Then
@@ -174,6 +179,7 @@ Partial Public Class FrmMain
             End If
             If rn > 0 = True Then
                 PctIcon4.Image = System.Drawing.Icon.FromHandle(rn).ToBitmap
+                DestroyIcon(New IntPtr(rn))
             End If
         End If
         ' The desktop.ini blocks below always assign rn before testing it and reset it afterwards.
@@ -203,6 +209,7 @@ Partial Public Class FrmMain
                 rn = ExtractIcon(Me.Handle.ToInt32, StrIcon, intIconid)
                 If rn > 0 = True Then
                     PctIcon5.Image = System.Drawing.Icon.FromHandle(rn).ToBitmap
+                    DestroyIcon(New IntPtr(rn))
                 End If
                 ' Reset so the next block cannot see this block's handle.
                 rn = 0
@@ -229,6 +236,7 @@ Partial Public Class FrmMain
                 rn = ExtractIcon(Me.Handle.ToInt32, StrIcon, intIconid)
                 If rn > 0 = True Then
                     PctIcon6.Image = System.Drawing.Icon.FromHandle(rn).ToBitmap
+                    DestroyIcon(New IntPtr(rn))
                 End If
                 rn = 0
             End If
@@ -254,6 +262,7 @@ Partial Public Class FrmMain
                 rn = ExtractIcon(Me.Handle.ToInt32, StrIcon, intIconid)
                 If rn > 0 = True Then
                     PctIcon15.Image = System.Drawing.Icon.FromHandle(rn).ToBitmap
+                    DestroyIcon(New IntPtr(rn))
                 End If
                 rn = 0
             End If
@@ -279,6 +288,7 @@ Partial Public Class FrmMain
                 rn = ExtractIcon(Me.Handle.ToInt32, StrIcon, intIconid)
                 If rn > 0 = True Then
                     PctIcon7.Image = System.Drawing.Icon.FromHandle(rn).ToBitmap
+                    DestroyIcon(New IntPtr(rn))
                 End If
                 rn = 0
             End If
@@ -304,6 +314,7 @@ Partial Public Class FrmMain
                 rn = ExtractIcon(Me.Handle.ToInt32, StrIcon, intIconid)
                 If rn > 0 = True Then
                     Me.PctIcon16.Image = System.Drawing.Icon.FromHandle(rn).ToBitmap
+                    DestroyIcon(New IntPtr(rn))
                 End If
                 rn = 0
             End If
@@ -329,6 +340,7 @@ Partial Public Class FrmMain
                 rn = ExtractIcon(Me.Handle.ToInt32, StrIcon, intIconid)
                 If rn > 0 = True Then
                     Me.PctIcon17.Image = System.Drawing.Icon.FromHandle(rn).ToBitmap
+                    DestroyIcon(New IntPtr(rn))
                 End If
                 rn = 0
             End If
@@ -354,6 +366,7 @@ Partial Public Class FrmMain
                 rn = ExtractIcon(Me.Handle.ToInt32, StrIcon, intIconid)
                 If rn > 0 = True Then
                     Me.PctIcon14.Image = System.Drawing.Icon.FromHandle(rn).ToBitmap
+                    DestroyIcon(New IntPtr(rn))
                 End If
                 rn = 0
             End If
@@ -374,6 +387,7 @@ Partial Public Class FrmMain
             rn = ExtractIcon(Me.Handle.ToInt32, StrIcon, intIconid)
             If rn > 0 = True Then
                 PctIcon8.Image = System.Drawing.Icon.FromHandle(rn).ToBitmap
+                DestroyIcon(New IntPtr(rn))
             End If
         Else
             ' The result here is not checked for Nothing. A missing value has no comma, so the
@@ -389,6 +403,7 @@ Partial Public Class FrmMain
             rn = ExtractIcon(Me.Handle.ToInt32, StrIcon, intIconid)
             If rn > 0 = True Then
                 PctIcon8.Image = System.Drawing.Icon.FromHandle(rn).ToBitmap
+                DestroyIcon(New IntPtr(rn))
             End If
         End If
         rn = 0
@@ -407,6 +422,7 @@ Partial Public Class FrmMain
             rn = ExtractIcon(Me.Handle.ToInt32, StrIcon, intIconid)
             If rn > 0 = True Then
                 PctIcon9.Image = System.Drawing.Icon.FromHandle(rn).ToBitmap
+                DestroyIcon(New IntPtr(rn))
             End If
         Else
             ' The built-in fallback goes through the same split, giving file "...\shell32.dll" and
@@ -423,6 +439,7 @@ Partial Public Class FrmMain
             rn = ExtractIcon(Me.Handle.ToInt32, StrIcon, intIconid)
             If rn > 0 = True Then
                 PctIcon9.Image = System.Drawing.Icon.FromHandle(rn).ToBitmap
+                DestroyIcon(New IntPtr(rn))
             End If
         End If
         'Icono 14
@@ -439,6 +456,7 @@ Partial Public Class FrmMain
             rn = ExtractIcon(Me.Handle.ToInt32, StrIcon, intIconid)
             If rn > 0 = True Then
                 PctIcon10.Image = System.Drawing.Icon.FromHandle(rn).ToBitmap
+                DestroyIcon(New IntPtr(rn))
             End If
         Else
             StrIcon = My.Computer.Registry.GetValue("HKEY_CLASSES_ROOT\CLSID\{F02C1A0D-BE21-4350-88B0-7367FC96EF3C}\DefaultIcon", vbNullString, vbNullString)
@@ -453,6 +471,7 @@ Partial Public Class FrmMain
             rn = ExtractIcon(Me.Handle.ToInt32, StrIcon, intIconid)
             If rn > 0 = True Then
                 PctIcon10.Image = System.Drawing.Icon.FromHandle(rn).ToBitmap
+                DestroyIcon(New IntPtr(rn))
             End If
         End If
         'Icono 15
@@ -469,6 +488,7 @@ Partial Public Class FrmMain
             rn = ExtractIcon(Me.Handle.ToInt32, StrIcon, intIconid)
             If rn > 0 = True Then
                 PctIcon11.Image = System.Drawing.Icon.FromHandle(rn).ToBitmap
+                DestroyIcon(New IntPtr(rn))
             End If
         Else
             StrIcon = My.Computer.Registry.GetValue("HKEY_CLASSES_ROOT\CLSID\{645FF040-5081-101B-9F08-00AA002F954E}\DefaultIcon", "Empty", vbNullString)
@@ -483,6 +503,7 @@ Partial Public Class FrmMain
             rn = ExtractIcon(Me.Handle.ToInt32, StrIcon, intIconid)
             If rn > 0 = True Then
                 PctIcon11.Image = System.Drawing.Icon.FromHandle(rn).ToBitmap
+                DestroyIcon(New IntPtr(rn))
             End If
         End If
         'Icono 16
@@ -499,6 +520,7 @@ Partial Public Class FrmMain
             rn = ExtractIcon(Me.Handle.ToInt32, StrIcon, intIconid)
             If rn > 0 = True Then
                 PctIcon12.Image = System.Drawing.Icon.FromHandle(rn).ToBitmap
+                DestroyIcon(New IntPtr(rn))
             End If
         Else
             StrIcon = My.Computer.Registry.GetValue("HKEY_CLASSES_ROOT\CLSID\{645FF040-5081-101B-9F08-00AA002F954E}\DefaultIcon", "Full", vbNullString)
@@ -513,6 +535,7 @@ Partial Public Class FrmMain
             rn = ExtractIcon(Me.Handle.ToInt32, StrIcon, intIconid)
             If rn > 0 = True Then
                 PctIcon12.Image = System.Drawing.Icon.FromHandle(rn).ToBitmap
+                DestroyIcon(New IntPtr(rn))
             End If
         End If
 
@@ -530,6 +553,7 @@ Partial Public Class FrmMain
             rn = ExtractIcon(Me.Handle.ToInt32, StrIcon, intIconid)
             If rn > 0 = True Then
                 PctIcon13.Image = System.Drawing.Icon.FromHandle(rn).ToBitmap
+                DestroyIcon(New IntPtr(rn))
             End If
         Else
             ' Unlike the file-type block, %SystemRoot% is not expanded here. The string goes to
@@ -546,6 +570,7 @@ Partial Public Class FrmMain
             rn = ExtractIcon(Me.Handle.ToInt32, StrIcon, intIconid)
             If rn > 0 = True Then
                 PctIcon13.Image = System.Drawing.Icon.FromHandle(rn).ToBitmap
+                DestroyIcon(New IntPtr(rn))
             End If
         End If
 
@@ -570,6 +595,7 @@ Partial Public Class FrmMain
                 rn = ExtractIcon(Me.Handle.ToInt32, StrIcon, intIconid)
                 If rn > 0 = True Then
                     PctIcon18.Image = System.Drawing.Icon.FromHandle(rn).ToBitmap
+                    DestroyIcon(New IntPtr(rn))
                 End If
             End If
 
@@ -590,6 +616,7 @@ Partial Public Class FrmMain
             rn = ExtractIcon(Me.Handle.ToInt32, StrIcon, intIconid)
             If rn > 0 = True Then
                 PctIcon2.Image = System.Drawing.Icon.FromHandle(rn).ToBitmap
+                DestroyIcon(New IntPtr(rn))
             End If
         Else
             ' Split like the others: file "%SystemRoot%\system32\imageres" and index 116.
@@ -605,6 +632,7 @@ Partial Public Class FrmMain
             rn = ExtractIcon(Me.Handle.ToInt32, StrIcon, intIconid)
             If rn > 0 = True Then
                 PctIcon2.Image = System.Drawing.Icon.FromHandle(rn).ToBitmap
+                DestroyIcon(New IntPtr(rn))
             End If
         End If
         rn = 0

@@ -12,6 +12,7 @@ Public Class frmCommandPromptColor
         Dim res As Int32 = ExtractIcon(Me.Handle.ToInt32, "%SystemRoot%\system32\cmd.exe", 0)
         If res > 0 Then
             CmdIcon.Image = System.Drawing.Icon.FromHandle(res).ToBitmap
+            DestroyIcon(New IntPtr(res))
         End If
 
         ' PadLeft keeps one-digit values two wide: 7 gives "07", so text is "7" and background
