@@ -172,6 +172,7 @@ Partial Public Class FrmMain
                 Next
                 If MyTweaker.CBOption.Items.Count = 0 Then Exit Sub
                 MyTweaker.CBOption.SelectedIndex = 0
+                MyTweaker.Visible = False
                 MyTweaker.Show(Me)
                 Exit Sub
             End If

@@ -250,6 +250,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub BtnGUIDGen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnGUIDGen.Click
+        FrmGuid.Visible = False
         FrmGuid.Show(Me)
     End Sub
 
@@ -332,6 +333,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
+        FrmMyComputer.Visible = False
         FrmMyComputer.Show(Me)
         FrmMyComputer.Tag = "shortcuticonlist"
         FrmMyComputer.ChkAllUsers.Visible = False
@@ -416,6 +418,7 @@ Partial Public Class FrmMain
 
     Private Sub btnHideCP_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnHideCP.Click
         ' Opens the shortcut list with the Control Panel option preselected.
+        FrmMyComputer.Visible = False
         FrmMyComputer.Show(Me)
         FrmMyComputer.RbControlPanel.Checked = True
 
