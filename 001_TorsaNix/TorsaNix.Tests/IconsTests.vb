@@ -62,6 +62,11 @@ Public Class IconsTests
                  frm.Button5.PerformClick()
                  Assert.Equal(c, Registry.GetValue(DriveC, "", Nothing))
                  Assert.Equal(myComputer, Registry.GetValue(Computer, "", Nothing))
+                 ' Cancel in the save dialog saves nothing and claims no success.
+                 frm.Button4.Visible = True
+                 AnswerNext("Cancel")
+                 frm.Button4.PerformClick()
+                 Assert.Equal({"Save As: "}, Dialogs)
              End Sub)
     End Sub
 

@@ -172,6 +172,40 @@ Public Class ToolsTests
                  frm.BtnMyTweaker.PerformClick()
                  frm.BtnTweakReset.PerformClick()
                  Assert.Null(Registry.GetValue("HKEY_CURRENT_USER\Software\TorsaNixTools", "Slot", Nothing))
+
+                 ' With no data saved, slot 1 is ticked when its named value exists.
+                 Registry.SetValue("HKEY_CURRENT_USER\Software\TorsaNixTools", "Slot", 5)
+                 For Each v In {"Opt1=Tools tweak", "RegKey1=HKEY_CURRENT_USER\Software\TorsaNixTools", "Data1=Slot", "Unchecked1=delete"}
+                     Registry.SetValue(Saved, v.Split("="c)(0), v.Split("="c)(1))
+                 Next
+                 frm.LoadMyTweaker()
+                 Assert.True(frm.ChkMyTweaker1.Checked)
+                 ' A saved key that starts with no hive resets My Tweaker, whose revert of that slot fails.
+                 Registry.SetValue(Saved, "RegKey1", "NoHive\Software")
+                 AnswerNext("OK") : AnswerNext("OK")
+                 frm.LoadMyTweaker()
+                 Assert.Equal({"Winbubble 1.70: Error: Invalid Registry Key Set. My Tweaker will Reset.", "WinBubble: Error: Registry key name must start with a valid base key name."}, Dialogs)
+                 Assert.Null(Registry.GetValue(Saved, "Opt1", Nothing))
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MyTweakerWindow_ShowsASlotAsSaved()
+        OnUi(Sub()
+                 Const Saved = "HKEY_LOCAL_MACHINE\SOFTWARE\TorsaNix\WinBubbles\MyTweaker"
+                 ClearKey(Saved)
+                 For Each v In {"Unchecked1=delete", "RegKey2=HKEY_CURRENT_USER\Software\A", "Data2=On", "ValueType2=STRING", "DataValue2=hello",
+                                "Unchecked2=notdelete", "RegKeyb2=HKEY_CURRENT_USER\Software\B", "Datab2=Off", "ValueTypeb2=STRING", "DataValueb2=bye"}
+                     Registry.SetValue(Saved, v.Split("="c)(0), v.Split("="c)(1))
+                 Next
+                 Dim frm = ToolsTab()
+                 frm.TxtMyTweaker1.Text = "One"
+                 frm.TxtMyTweaker2.Text = "Two"
+                 frm.BtnMyTweaker.PerformClick()
+                 Dim win = DefaultForm(Of MyTweaker)()
+                 win.CBOption.SelectedIndex = 1
+                 Assert.Equal({"hello", "HKEY_CURRENT_USER\Software\B", "bye"}, {win.TxtValueData1.Text, win.TxtKey2.Text, win.TxtValueData2.Text})
+                 win.Close()
              End Sub)
     End Sub
 End Class

@@ -60,4 +60,15 @@ Public Class UtilitiesTests
                  Assert.Equal({"UserAccountControlSettings.exe"}, StubLog())
              End Sub)
     End Sub
+
+    <Fact>
+    Public Sub DosUtilitiesListNetstatOnceAndAToolFoundUnderWindir()
+        OnUi(Sub()
+                 Dim frm = DefaultForm(Of FrmMain)()
+                 Click(frm, "BtnDOSUtil")
+                 Dim captions = frm.ListViewUtil.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text)
+                 Assert.Single(captions, "netstat")
+                 Assert.Contains("sdclt", captions)
+             End Sub)
+    End Sub
 End Class

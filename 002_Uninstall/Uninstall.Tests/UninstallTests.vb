@@ -32,6 +32,12 @@ Public Class UninstallTests
                  Assert.Null(Registry.GetValue(Installed, "path", Nothing))
                  Assert.Null(Registry.GetValue(AddRemove, "DisplayName", Nothing))
                  Assert.Equal({"WinBubble: Thank you for using the application.", "WinBubble: Thank you for using the application."}, Dialogs)
+
+                 ' Run again with the program's key already gone: the Add/Remove entry still goes.
+                 Registry.SetValue(AddRemove, "DisplayName", "WinBubble")
+                 AnswerNext("OK")
+                 Ctl(Of Button)(form, "ButtonUninstall").PerformClick()
+                 Assert.Null(Registry.GetValue(AddRemove, "DisplayName", Nothing))
              End Sub)
     End Sub
 End Class
