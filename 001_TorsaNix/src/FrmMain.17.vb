@@ -77,7 +77,7 @@ Partial Public Class FrmMain
 
         'Read HKCU,explorer
 
-        Dim cvers As Boolean
+        Dim AlreadyListed As Boolean
 
 
         ' Source 2: per-user OpenWithProgids. Its value names are ProgIDs, not application names.
@@ -93,7 +93,7 @@ Partial Public Class FrmMain
                 s5 = Registry.GetValue("HKEY_CLASSES_ROOT\" + s2 + "\shell\Play\command", Nothing, Nothing)
 
                 j = 0
-                cvers = False
+                AlreadyListed = False
                 ' The loop body runs before its condition, so an empty list must exit here, or
                 ' Items(0) would throw.
                 Do
@@ -103,25 +103,25 @@ Partial Public Class FrmMain
                         ' Substring test without case: a ProgID is treated as a duplicate when its
                         ' command path contains a name already listed.
                         If s4.ToLower.IndexOf(LstContextMenu.Items(j).ToString.ToLower) > -1 Then
-                            cvers = True
+                            AlreadyListed = True
                             Exit Do
                         Else
-                            cvers = False
+                            AlreadyListed = False
                         End If
                     End If
 
                     If s5 IsNot Nothing Then
                         If s5.ToLower.IndexOf(LstContextMenu.Items(j).ToString.ToLower) > -1 Then
-                            cvers = True
+                            AlreadyListed = True
                             Exit Do
                         Else
-                            cvers = False
+                            AlreadyListed = False
                         End If
                     End If
 
                     j = j + 1
                 Loop Until j >= LstContextMenu.Items.Count
-                If cvers = False Then
+                If AlreadyListed = False Then
                     If s2.Trim <> "" Then
                         LstContextMenu.Items.Add(s2)
 

@@ -72,17 +72,17 @@ Partial Public Class FrmMain
         ' In this source the value names themselves are ProgIDs.
         regkey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\FileExts\" & CbFileType2.Text & "\OpenWithProgids", True)
         Dim cr3 As Integer = 0
-        Dim alexa As Boolean
-        Dim regValuelexa As String
+        Dim AlreadyListed As Boolean
+        Dim regValueopen As String
         Dim regValueplay As String
         If Not (regkey Is Nothing) Then
             For Each RVN As String In regkey.GetValueNames()
                 ' Registry.GetValue returns Nothing when the key is absent, so a ProgID without an
                 ' Open or Play verb leaves that command Nothing and it is not tested.
-                regValuelexa = Registry.GetValue("HKEY_CLASSES_ROOT\" & RVN & "\shell\Open\command", vbNullString, Nothing)
+                regValueopen = Registry.GetValue("HKEY_CLASSES_ROOT\" & RVN & "\shell\Open\command", vbNullString, Nothing)
                 regValueplay = Registry.GetValue("HKEY_CLASSES_ROOT\" & RVN & "\shell\Play\command", vbNullString, Nothing)
                 cr3 = 0
-                alexa = False
+                AlreadyListed = False
                 ' A ProgID is dropped if either command line contains the name of any program
                 ' already listed. For example, the command "C:\Apps\app.exe" "%1" contains
                 ' "app.exe", so that ProgID counts as already shown. Both strings are lowercased
@@ -91,26 +91,26 @@ Partial Public Class FrmMain
                     ' With an empty list there is nothing to compare against, and the loop ends
                     ' before reading Items(cr3).
                     If LstContextMenu.Items.Count = 0 Then Exit Do
-                    If Not (regValuelexa Is Nothing) Then
-                        If regValuelexa.ToLower.IndexOf(LstContextMenu.Items.Item(cr3).ToString.ToLower) > -1 Then
-                            alexa = True
+                    If Not (regValueopen Is Nothing) Then
+                        If regValueopen.ToLower.IndexOf(LstContextMenu.Items.Item(cr3).ToString.ToLower) > -1 Then
+                            AlreadyListed = True
                             Exit Do
                         Else
-                            alexa = False
+                            AlreadyListed = False
                         End If
                     End If
 
                     If Not (regValueplay Is Nothing) Then
                         If regValueplay.ToLower.IndexOf(LstContextMenu.Items.Item(cr3).ToString.ToLower) > -1 Then
-                            alexa = True
+                            AlreadyListed = True
                             Exit Do
                         Else
-                            alexa = False
+                            AlreadyListed = False
                         End If
                     End If
                     cr3 += 1
                 Loop Until cr3 >= LstContextMenu.Items.Count
-                If alexa = False Then
+                If AlreadyListed = False Then
                     ' GetValueNames reports the key's default value as an empty name, which this
                     ' test keeps out of the list.
                     If RVN.Trim <> "" Then
