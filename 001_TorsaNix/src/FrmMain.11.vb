@@ -125,9 +125,9 @@ Partial Public Class FrmMain
                     If MessageBox.Show("Do you want to backup first?", "WinBubbles", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then
                         i = SaveFileDg.ShowDialog()
 
-                        ' 2 is DialogResult.Cancel, which is also returned when the dialog is
-                        ' closed; any other result exports.
-                        If i <> 2 Then
+                        ' Cancel is also returned when the dialog is closed; any other result
+                        ' exports.
+                        If i <> DialogResult.Cancel Then
                             ' OpenWith runs parallel to the list items; each entry is the full
                             ' registry path, hive name included, of the key that holds that item.
                             ExportSettings(SaveFileDg.FileName, OpenWith(LstContextMenu.SelectedIndex))

@@ -396,8 +396,8 @@ Partial Public Class FrmMain
             OpenFileDg.Filter = "Exe files|*.exe|All files|*.*"
             OpenResult = OpenFileDg.ShowDialog
 
-            ' 2 is DialogResult.Cancel. Cancelling leaves both fields unchanged.
-            If OpenResult = 2 Then Return
+            ' Cancelling leaves both fields unchanged.
+            If OpenResult = DialogResult.Cancel Then Return
 
             TxtFileFolder.Text = OpenFileDg.FileName
             ' ",0" picks the first icon resource inside the chosen program.
@@ -409,7 +409,7 @@ Partial Public Class FrmMain
             Dim selectFolder As New FolderBrowserDialog()
             OpenResult = selectFolder.ShowDialog
 
-            If OpenResult = 2 Then Return
+            If OpenResult = DialogResult.Cancel Then Return
 
             ' The path is quoted so that folders with spaces reach explorer.exe as one argument.
             TxtFileFolder.Text = "explorer.exe " + ControlChars.Quote + selectFolder.SelectedPath + ControlChars.Quote
@@ -516,8 +516,8 @@ Partial Public Class FrmMain
             OpenFileDg.Filter = "Jpeg files|*.jpg"
             OpenResult = OpenFileDg.ShowDialog
 
-            ' 1 is DialogResult.OK. Any other result does nothing.
-            If OpenResult = 1 Then
+            ' Any result but OK does nothing.
+            If OpenResult = DialogResult.OK Then
 
                 If OpenFileDg.CheckFileExists = True Or OpenFileDg.CheckPathExists = True Then
 

@@ -181,9 +181,8 @@ Partial Public Class FrmMain
                 OpenFileDg.FileName = "*.m3u"
                 OpenFileDg.Filter = "Media Playlist|*.m3u;*.asx;*.wax;*.wpl;*.wvx;*.wmx;*.search-ms|Try any files|*.*|MP3 files|*.mp3|MP4 files|*.mp4;*.m4v;*.mp4v;*.3gp;*.3gpp;*.3g2;*.3gp2;*.m4a|Windows audio file|*.wma;*.mp2;*.aac;*.wav;*.snd;*.au;*.aif;*.aiff;*.aifc;*.mp3;*.adts"
                 retval = OpenFileDg.ShowDialog()
-                ' ShowDialog returns a DialogResult, and 1 is DialogResult.OK. Cancel leaves
-                ' everything unchanged.
-                If retval = 1 Then
+                ' Cancel leaves everything unchanged.
+                If retval = DialogResult.OK Then
                     If OpenFileDg.CheckFileExists = True Or OpenFileDg.CheckPathExists = True Then Process.Start(OpenFileDg.FileName)
                 End If
             Catch ex3 As Exception
@@ -197,7 +196,7 @@ Partial Public Class FrmMain
                 OpenFileDg.FileName = "*.*"
                 OpenFileDg.Filter = "Try any files|*.*|DIVX files|*.avi|MP4 Video File|*.mp4;*.m4v;*.mp4v;*.3gp;*.3gpp;*.3g2;*.3gp2|MPEG Movie File|*.mpeg;*.mpg;*.m1v;*.m2v;*.mod;*.mpa;*.mpe;*.ifo;*.vob|Windows Media file|*.asf;*.wm;*.wma;*.mwv;*.wmd|QuickTime Movie|*.mov|MPEG-2 TS Video File|*.m2ts;*.m2t;*.mts;*.ts;*.tts|Microsoft Recorded TV Show|*.dvr-ms;*.wtv|MIDI File|*.mid;*.midi;*.rmi|Media Playlist|*.m3u;*.asx;*.wax;*.wpl;*.wvx;*.wmx;*.search-ms"
                 retval1 = OpenFileDg.ShowDialog()
-                If retval1 = 1 Then
+                If retval1 = DialogResult.OK Then
                     If OpenFileDg.CheckFileExists = True Or OpenFileDg.CheckPathExists = True Then Process.Start(OpenFileDg.FileName)
                 End If
             Catch ex3 As Exception

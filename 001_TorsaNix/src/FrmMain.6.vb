@@ -210,9 +210,8 @@ Partial Public Class FrmMain
                 OpenFileDg.FileName = "*.m3u"
                 OpenFileDg.Filter = "Media Playlist|*.m3u;*.asx;*.wax;*.wpl;*.wvx;*.wmx;*.search-ms|Try any files|*.*|MP3 files|*.mp3|MP4 files|*.mp4;*.m4v;*.mp4v;*.3gp;*.3gpp;*.3g2;*.3gp2;*.m4a|Windows audio file|*.wma;*.mp2;*.aac;*.wav;*.snd;*.au;*.aif;*.aiff;*.aifc;*.mp3;*.adts"
                 answer = OpenFileDg.ShowDialog()
-                ' ShowDialog returns a DialogResult, and OK has the value 1. Cancelling therefore
-                ' skips the launch.
-                If answer = 1 Then
+                ' Cancelling skips the launch.
+                If answer = DialogResult.OK Then
                     If OpenFileDg.CheckFileExists = True Or OpenFileDg.CheckPathExists = True Then
                         ' The chosen file opens in whatever program Windows has associated with
                         ' its extension. Errors, such as an extension with no associated program,
@@ -240,7 +239,7 @@ Partial Public Class FrmMain
                 OpenFileDg.Filter = "Try any files|*.*|DIVX files|*.avi|MP4 Video File|*.mp4;*.m4v;*.mp4v;*.3gp;*.3gpp;*.3g2;*.3gp2|MPEG Movie File|*.mpeg;*.mpg;*.m1v;*.m2v;*.mod;*.mpa;*.mpe;*.ifo;*.vob|Windows Media file|*.asf;*.wm;*.wma;*.mwv;*.wmd|QuickTime Movie|*.mov|MPEG-2 TS Video File|*.m2ts;*.m2t;*.mts;*.ts;*.tts|Microsoft Recorded TV Show|*.dvr-ms;*.wtv|MIDI File|*.mid;*.midi;*.rmi|Media Playlist|*.m3u;*.asx;*.wax;*.wpl;*.wvx;*.wmx;*.search-ms"
 
                 answer = OpenFileDg.ShowDialog()
-                If answer = 1 Then
+                If answer = DialogResult.OK Then
                     If OpenFileDg.CheckFileExists = True Or OpenFileDg.CheckPathExists = True Then
                         Diagnostics.Process.Start(OpenFileDg.FileName)
                     End If
