@@ -146,7 +146,7 @@ Partial Public Class FrmMain
                                         ' order as a string. MRUList is skipped, and only the
                                         ' first value whose data equals the selected name is
                                         ' deleted.
-                                        If CStr(My.Computer.Registry.GetValue(OpenWith(LstContextMenu.SelectedIndex), ValName, Nothing).ToString) = LstContextMenu.SelectedItem Then
+                                        If My.Computer.Registry.GetValue(OpenWith(LstContextMenu.SelectedIndex), ValName, Nothing).ToString = LstContextMenu.SelectedItem Then
                                             k.DeleteValue(ValName)
                                             Exit For
                                         End If
@@ -171,7 +171,7 @@ Partial Public Class FrmMain
                     If OpenWith(LstContextMenu.SelectedIndex).IndexOf("HKEY_CLASSES_ROOT\" & CbFileType2.Text & "\OpenWithList") > -1 Then
                         My.Computer.Registry.ClassesRoot.DeleteSubKeyTree((OpenWith(LstContextMenu.SelectedIndex)).Substring(OpenWith(LstContextMenu.SelectedIndex).IndexOf("\") + 1) + "\" + LstContextMenu.SelectedItem)
                     ElseIf OpenWith(LstContextMenu.SelectedIndex).IndexOf("HKEY_CLASSES_ROOT\" & CbFileType2.Text & "\OpenWithProgids") > -1 Then
-                        Dim k As Microsoft.Win32.RegistryKey = My.Computer.Registry.ClassesRoot.OpenSubKey(CStr(CbFileType2.Text + "\" + "OpenWithProgids"), True)
+                        Dim k As Microsoft.Win32.RegistryKey = My.Computer.Registry.ClassesRoot.OpenSubKey(CbFileType2.Text + "\" + "OpenWithProgids", True)
                         k.DeleteValue(LstContextMenu.SelectedItem)
                         k.Close()
                     End If

@@ -22,22 +22,22 @@ Partial Public Class FrmMain
             ' The base folder is the system path cut just after the backslash before "\system".
             ' For example, "C:\Windows\system32" gives "C:\Windows\", so the picture is
             ' "C:\Windows\Globalization\MCT\logonbackgrounds\<name>.jpg".
-            If System.IO.File.Exists(Mid(System.Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(System.Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)).ToString & "Globalization\MCT\logonbackgrounds\" & StrFilename & ".jpg") = True Then
-                JpgInfo = My.Computer.FileSystem.GetFileInfo(Mid(System.Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(System.Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)).ToString & "Globalization\MCT\logonbackgrounds\" & StrFilename & ".jpg")
+            If System.IO.File.Exists(Mid(System.Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(System.Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)) & "Globalization\MCT\logonbackgrounds\" & StrFilename & ".jpg") = True Then
+                JpgInfo = My.Computer.FileSystem.GetFileInfo(Mid(System.Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(System.Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)) & "Globalization\MCT\logonbackgrounds\" & StrFilename & ".jpg")
                 ' At 249000 bytes or more the picture is re-encoded again. Below that the loop
                 ' ends early, so a small file is never touched.
                 If JpgInfo.Length >= 249000 Then
                     ' The steps below expect the result as <name>_tmp<x>.jpg in the same folder.
-                    ConvertImages(StrFilename.ToString & "_tmp" & x.ToString, Mid(System.Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(System.Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)).ToString & "Globalization\MCT\logonbackgrounds\" & StrFilename & ".jpg", JpgInfo.Length, 0)
+                    ConvertImages(StrFilename & "_tmp" & x.ToString, Mid(System.Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(System.Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)) & "Globalization\MCT\logonbackgrounds\" & StrFilename & ".jpg", JpgInfo.Length, 0)
                     Application.DoEvents()
                     Try
                         ' The original is deleted before the copy because File.Copy without
                         ' overwrite throws when the destination already exists.
-                        System.IO.File.Delete(Mid(System.Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(System.Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)).ToString & "Globalization\MCT\logonbackgrounds\" & StrFilename & ".jpg")
+                        System.IO.File.Delete(Mid(System.Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(System.Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)) & "Globalization\MCT\logonbackgrounds\" & StrFilename & ".jpg")
                         Application.DoEvents()
-                        System.IO.File.Copy(Mid(System.Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(System.Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)).ToString & "Globalization\MCT\logonbackgrounds\" & StrFilename & "_tmp" & x.ToString & ".jpg", Mid(System.Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(System.Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)).ToString & "Globalization\MCT\logonbackgrounds\" & StrFilename & ".jpg")
+                        System.IO.File.Copy(Mid(System.Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(System.Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)) & "Globalization\MCT\logonbackgrounds\" & StrFilename & "_tmp" & x.ToString & ".jpg", Mid(System.Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(System.Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)) & "Globalization\MCT\logonbackgrounds\" & StrFilename & ".jpg")
                         Application.DoEvents()
-                        System.IO.File.Delete(Mid(System.Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(System.Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)).ToString & "Globalization\MCT\logonbackgrounds\" & StrFilename & "_tmp" & x.ToString & ".jpg")
+                        System.IO.File.Delete(Mid(System.Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(System.Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)) & "Globalization\MCT\logonbackgrounds\" & StrFilename & "_tmp" & x.ToString & ".jpg")
                         Application.DoEvents()
                     Catch ex As Exception
                         ' An error leaves the temp file in place so the check below can still put
@@ -51,12 +51,12 @@ Partial Public Class FrmMain
             ' This is the recovery step. If the delete above worked but the copy failed, the
             ' original is gone, so it is restored from this attempt's temp file. Any error here
             ' moves on to the next attempt.
-            If System.IO.File.Exists(Mid(System.Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(System.Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)).ToString & "Globalization\MCT\logonbackgrounds\" & StrFilename & ".jpg") = False Then
+            If System.IO.File.Exists(Mid(System.Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(System.Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)) & "Globalization\MCT\logonbackgrounds\" & StrFilename & ".jpg") = False Then
                 Try
-                    If System.IO.File.Exists(Mid(System.Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(System.Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)).ToString & "Globalization\MCT\logonbackgrounds\" & StrFilename & "_tmp" & x.ToString & ".jpg") = True Then
-                        System.IO.File.Copy(Mid(System.Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(System.Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)).ToString & "Globalization\MCT\logonbackgrounds\" & StrFilename & "_tmp" & x.ToString & ".jpg", Mid(System.Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(System.Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)).ToString & "Globalization\MCT\logonbackgrounds\" & StrFilename & ".jpg")
+                    If System.IO.File.Exists(Mid(System.Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(System.Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)) & "Globalization\MCT\logonbackgrounds\" & StrFilename & "_tmp" & x.ToString & ".jpg") = True Then
+                        System.IO.File.Copy(Mid(System.Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(System.Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)) & "Globalization\MCT\logonbackgrounds\" & StrFilename & "_tmp" & x.ToString & ".jpg", Mid(System.Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(System.Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)) & "Globalization\MCT\logonbackgrounds\" & StrFilename & ".jpg")
                         Application.DoEvents()
-                        System.IO.File.Delete(Mid(System.Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(System.Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)).ToString & "Globalization\MCT\logonbackgrounds\" & StrFilename & "_tmp" & x.ToString & ".jpg")
+                        System.IO.File.Delete(Mid(System.Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(System.Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)) & "Globalization\MCT\logonbackgrounds\" & StrFilename & "_tmp" & x.ToString & ".jpg")
                         Application.DoEvents()
                     End If
                 Catch ex As Exception

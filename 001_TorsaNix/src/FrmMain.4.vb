@@ -505,7 +505,6 @@ Partial Public Class FrmMain
                     IntIconIndex = Mid(StrIconFile, CInt(Val(InStr(StrIconFile, ",", CompareMethod.Text) + 1)))
                     StrIconFile = Mid(StrIconFile, 1, InStr(StrIconFile, ",", CompareMethod.Text) - 1)
                     StrIconFile = StrIconFile.Replace(Chr(34), "")
-                    Environment.GetFolderPath(System.Environment.SpecialFolder.System)
                     ' Replace is case-sensitive, so it handles only the lowercase forms
                     ' "%systemroot%\system32" and "%programfiles%"; any remaining environment
                     ' variables are then expanded in any case, only when the value contains a comma.

@@ -24,26 +24,26 @@ Partial Public Class FrmMain
             ' Mid(path, 1, 11) gives "C:\Windows\", and the full file is
             ' C:\Windows\Globalization\MCT\logonbackgrounds\StrFilename.jpg. The match is a Text
             ' compare, so it ignores case.
-            If System.IO.File.Exists(Mid(Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)).ToString & "Globalization\MCT\logonbackgrounds\" & StrFilename & ".jpg") = True Then
+            If System.IO.File.Exists(Mid(Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)) & "Globalization\MCT\logonbackgrounds\" & StrFilename & ".jpg") = True Then
                 Dim fi3 As System.IO.FileInfo
-                fi3 = My.Computer.FileSystem.GetFileInfo(Mid(Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)).ToString & "Globalization\MCT\logonbackgrounds\" & StrFilename & ".jpg")
+                fi3 = My.Computer.FileSystem.GetFileInfo(Mid(Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)) & "Globalization\MCT\logonbackgrounds\" & StrFilename & ".jpg")
                 ' The limit is 249 * 1000 = 249,000 bytes. A 300,000-byte file takes another pass,
                 ' and a 240,000-byte file stops the loop.
                 If fi3.Length >= 249 * 1000 Then
                     ' Passes a different temporary name on each pass (_tmp0, _tmp1 and so on)
                     ' along with the current file path, its size in bytes, and 0.
-                    ConvertImages(StrFilename.ToString & "_tmp" & icount.ToString, Mid(Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)).ToString & "Globalization\MCT\logonbackgrounds\" & StrFilename & ".jpg", fi3.Length, 0)
+                    ConvertImages(StrFilename & "_tmp" & icount.ToString, Mid(Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)) & "Globalization\MCT\logonbackgrounds\" & StrFilename & ".jpg", fi3.Length, 0)
                     Application.DoEvents()
                     ' The swap runs in a fixed order: delete the original, copy the temporary file
                     ' over it, then delete the temporary file. Any exception is swallowed, which
                     ' can leave the original deleted while this pass's temporary file is still
                     ' present. The block that follows handles that case.
                     Try
-                        IO.File.Delete(Mid(Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)).ToString & "Globalization\MCT\logonbackgrounds\" & StrFilename & ".jpg")
+                        IO.File.Delete(Mid(Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)) & "Globalization\MCT\logonbackgrounds\" & StrFilename & ".jpg")
                         Application.DoEvents()
-                        IO.File.Copy(Mid(Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)).ToString & "Globalization\MCT\logonbackgrounds\" & StrFilename & "_tmp" & icount.ToString & ".jpg", Mid(Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)).ToString & "Globalization\MCT\logonbackgrounds\" & StrFilename & ".jpg")
+                        IO.File.Copy(Mid(Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)) & "Globalization\MCT\logonbackgrounds\" & StrFilename & "_tmp" & icount.ToString & ".jpg", Mid(Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)) & "Globalization\MCT\logonbackgrounds\" & StrFilename & ".jpg")
                         Application.DoEvents()
-                        IO.File.Delete(Mid(Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)).ToString & "Globalization\MCT\logonbackgrounds\" & StrFilename & "_tmp" & icount.ToString & ".jpg")
+                        IO.File.Delete(Mid(Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)) & "Globalization\MCT\logonbackgrounds\" & StrFilename & "_tmp" & icount.ToString & ".jpg")
                         Application.DoEvents()
                     Catch ex As Exception
 
@@ -57,12 +57,12 @@ Partial Public Class FrmMain
             ' StrFilename.jpg is missing but this pass's _tmpN.jpg exists, that file is copied
             ' into place and deleted. Only the current pass number is checked, so temporary files
             ' left by earlier passes are not looked at.
-            If IO.File.Exists(Mid(Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)).ToString & "Globalization\MCT\logonbackgrounds\" & StrFilename & ".jpg") = False Then
+            If IO.File.Exists(Mid(Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)) & "Globalization\MCT\logonbackgrounds\" & StrFilename & ".jpg") = False Then
                 Try
-                    If IO.File.Exists(Mid(Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)).ToString & "Globalization\MCT\logonbackgrounds\" & StrFilename & "_tmp" & icount.ToString & ".jpg") = True Then
-                        IO.File.Copy(Mid(Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)).ToString & "Globalization\MCT\logonbackgrounds\" & StrFilename & "_tmp" & icount.ToString & ".jpg", Mid(Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)).ToString & "Globalization\MCT\logonbackgrounds\" & StrFilename & ".jpg")
+                    If IO.File.Exists(Mid(Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)) & "Globalization\MCT\logonbackgrounds\" & StrFilename & "_tmp" & icount.ToString & ".jpg") = True Then
+                        IO.File.Copy(Mid(Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)) & "Globalization\MCT\logonbackgrounds\" & StrFilename & "_tmp" & icount.ToString & ".jpg", Mid(Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)) & "Globalization\MCT\logonbackgrounds\" & StrFilename & ".jpg")
                         Application.DoEvents()
-                        IO.File.Delete(Mid(Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)).ToString & "Globalization\MCT\logonbackgrounds\" & StrFilename & "_tmp" & icount.ToString & ".jpg")
+                        IO.File.Delete(Mid(Environment.GetFolderPath(Environment.SpecialFolder.System), 1, InStr(Environment.GetFolderPath(Environment.SpecialFolder.System), "\system", CompareMethod.Text)) & "Globalization\MCT\logonbackgrounds\" & StrFilename & "_tmp" & icount.ToString & ".jpg")
                         Application.DoEvents()
                     End If
                 Catch ex As Exception
