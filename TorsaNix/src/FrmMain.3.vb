@@ -44,26 +44,24 @@ Partial Public Class FrmMain
     ''' matches the saved data. Reading stops at the first slot with no "Opt" value.
     ''' </summary>
     Sub LoadMyTweaker()
-        Dim main As Integer = 0
+        Dim Slot As Integer = 0
         Dim MySubKey As String = ""
         Dim MyValueName As String = ""
         Dim MyValueData As String = ""
         Dim MyValueTypeData As String = ""
-        Dim unchecko As String = ""
         Dim Result As String = ""
-        main = 0
-        main = 1
+        Slot = 0
+        Slot = 1
         ' The loop body runs once per slot number. It runs at least once, and the Loop While test
         ' caps it at slot 6.
         Do
             ' GetValue returns Nothing when the name is absent. Assigned to a String, that Nothing
             ' compares equal to "" at the end check below.
-            Result = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\TorsaNix\WinBubbles\MyTweaker", "Opt" & main, Nothing)
-            MySubKey = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\TorsaNix\WinBubbles\MyTweaker", "RegKey" & main, Nothing)
-            MyValueName = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\TorsaNix\WinBubbles\MyTweaker", "Data" & main, Nothing)
-            MyValueData = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\TorsaNix\WinBubbles\MyTweaker", "DataValue" & main, Nothing)
-            MyValueTypeData = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\TorsaNix\WinBubbles\MyTweaker", "ValueType" & main, Nothing)
-            unchecko = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\TorsaNix\WinBubbles\MyTweaker", "Unchecked" & main, Nothing)
+            Result = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\TorsaNix\WinBubbles\MyTweaker", "Opt" & Slot, Nothing)
+            MySubKey = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\TorsaNix\WinBubbles\MyTweaker", "RegKey" & Slot, Nothing)
+            MyValueName = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\TorsaNix\WinBubbles\MyTweaker", "Data" & Slot, Nothing)
+            MyValueData = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\TorsaNix\WinBubbles\MyTweaker", "DataValue" & Slot, Nothing)
+            MyValueTypeData = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\TorsaNix\WinBubbles\MyTweaker", "ValueType" & Slot, Nothing)
             Try
                 ' The comparison's outcome is not acted on. The call is here so that a stored
                 ' RegKey without a valid hive prefix raises its exception now, before any checkbox
@@ -98,7 +96,7 @@ Partial Public Class FrmMain
             ' Each slot number selects its own checkbox; the four-way test inside is repeated per
             ' slot. Comparisons of the Object from GetValue with a String are late-bound. For
             ' example, a DWORD 1 matches a stored DataValue of "1".
-            If main = 1 Then
+            If Slot = 1 Then
                 ChkMyTweaker1.Enabled = True
                 ChkMyTweaker1.Text = Result
                 ' The name "(Default)" means the key's unnamed default value, which is why
@@ -136,7 +134,7 @@ Partial Public Class FrmMain
                         ChkMyTweaker1.CheckState = CheckState.Unchecked
                     End If
                 End If
-            ElseIf main = 2 Then
+            ElseIf Slot = 2 Then
                 ChkMyTweaker2.Enabled = True
                 ChkMyTweaker2.Text = Result
                 If MyValueName = "(Default)" And MyValueData <> "" Then
@@ -164,7 +162,7 @@ Partial Public Class FrmMain
                         ChkMyTweaker2.CheckState = CheckState.Unchecked
                     End If
                 End If
-            ElseIf main = 3 Then
+            ElseIf Slot = 3 Then
                 ChkMyTweaker3.Enabled = True
                 ChkMyTweaker3.Text = Result
                 If MyValueName = "(Default)" And MyValueData <> "" Then
@@ -194,7 +192,7 @@ Partial Public Class FrmMain
                         ChkMyTweaker3.CheckState = CheckState.Unchecked
                     End If
                 End If
-            ElseIf main = 4 Then
+            ElseIf Slot = 4 Then
                 ChkMyTweaker4.Enabled = True
                 ChkMyTweaker4.Text = Result
                 If MyValueName = "(Default)" And MyValueData <> "" Then
@@ -226,7 +224,7 @@ Partial Public Class FrmMain
                         ChkMyTweaker4.CheckState = CheckState.Unchecked
                     End If
                 End If
-            ElseIf main = 5 Then
+            ElseIf Slot = 5 Then
                 ChkMyTweaker5.Enabled = True
                 ChkMyTweaker5.Text = Result
                 If MyValueName = "(Default)" And MyValueData <> "" Then
@@ -258,7 +256,7 @@ Partial Public Class FrmMain
                         ChkMyTweaker5.CheckState = CheckState.Unchecked
                     End If
                 End If
-            ElseIf main = 6 Then
+            ElseIf Slot = 6 Then
                 ChkMyTweaker6.Enabled = True
                 ChkMyTweaker6.Text = Result
                 If MyValueName = "(Default)" And MyValueData <> "" Then
@@ -301,9 +299,9 @@ Partial Public Class FrmMain
             End If
             ' The counter advances only after a slot is loaded. The Exit Do above leaves before
             ' this line, so a missing slot never increments it.
-            main = main + 1
+            Slot = Slot + 1
 
-        Loop While main <= 6
+        Loop While Slot <= 6
         ' Loading ticks boxes only through CheckState, not through clicks. Clearing the Tags here
         ' leaves no box marked as user-changed once the saved state is on screen.
         ChkMyTweaker1.Tag = ""
@@ -312,7 +310,7 @@ Partial Public Class FrmMain
         ChkMyTweaker4.Tag = ""
         ChkMyTweaker5.Tag = ""
         ChkMyTweaker6.Tag = ""
-        main = 0
+        Slot = 0
     End Sub
     ''' <summary>
     ''' One handler serves all six checkboxes and picks the one that raised the event. The click
