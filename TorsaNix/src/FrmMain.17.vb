@@ -320,14 +320,6 @@ Partial Public Class FrmMain
 
             End If
 
-            If TxtIcon.Text.Trim <> "" Then
-
-                My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\" + lblGuid.Text, Nothing, TxtName.Text, RegistryValueKind.String)
-
-                My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\" + lblGuid.Text + "\Shell\Open\command", Nothing, TxtFileFolder.Text, RegistryValueKind.String)
-
-            End If
-
             MessageBox.Show("Shortcut Icon has been added. To remove the icon, click the Hide/Show Item. Thank you.", "WinBubbles", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
             ' Opens the view where the new icon appears.

@@ -287,12 +287,6 @@ Partial Public Class FrmMain
             ' The tooltip is stored as the InfoTip value under the CLSID key.
             If TxtToolTip.Text.Trim <> "" Then My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\" & lblGuid.Text, "InfoTip", TxtToolTip.Text, RegistryValueKind.String)
 
-            'Also register the new Guid if the TxtIcon.Text is not empty
-            If TxtIcon.Text.Trim <> "" AndAlso lblGuid.Text = guID Then
-                My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\" & guID, Nothing, TxtName.Text, RegistryValueKind.String)
-                My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\" & guID & "\Shell\Open\command", Nothing, TxtFileFolder.Text, RegistryValueKind.String)
-            End If
-
             MessageBox.Show("Shortcut Icon has been added. To remove the icon, click the Hide/Show Item. Thank you.", "WinBubbles", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
             ' Opens Explorer or Control Panel so the new item can be seen in the location chosen.
