@@ -269,6 +269,7 @@ Partial Public Class FrmMain
     End Sub
     Private Sub BtnGUIDGen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnGUIDGen.Click
 
+        FrmGuid.Visible = False
         FrmGuid.Show(Me)
     End Sub
 
@@ -372,6 +373,7 @@ Partial Public Class FrmMain
 
     Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
 
+        ShortcutIconList.Visible = False
         ShortcutIconList.Show(Me)
         ShortcutIconList.Tag = "shortcuticonlist"
         ShortcutIconList.ChkUser.Visible = False
@@ -458,6 +460,7 @@ Partial Public Class FrmMain
     End Sub
     Private Sub btnHideCP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHideCP.Click
 
+        ShortcutIconList.Visible = False
         ShortcutIconList.Show(Me)
 
         ShortcutIconList.RbControlPanel.Checked = True
