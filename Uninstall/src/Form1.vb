@@ -67,14 +67,11 @@ Public Class Form1
         Try
         If chkaddremove.Checked = True Then
                 ' If this throws, the HKCU entry below is still removed.
+                ' False: a key that is already gone is no error.
                 Try
-                    If My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\TorsaNix\WinBubbles") IsNot Nothing Then
-                        My.Computer.Registry.LocalMachine.DeleteSubKeyTree("SOFTWARE\TorsaNix\WinBubbles")
-                    End If
+                    My.Computer.Registry.LocalMachine.DeleteSubKeyTree("SOFTWARE\TorsaNix\WinBubbles", False)
                 Finally
-                    If My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Uninstall\WinBubble") IsNot Nothing Then
-                        My.Computer.Registry.CurrentUser.DeleteSubKeyTree("Software\Microsoft\Windows\CurrentVersion\Uninstall\WinBubble")
-                    End If
+                    My.Computer.Registry.CurrentUser.DeleteSubKeyTree("Software\Microsoft\Windows\CurrentVersion\Uninstall\WinBubble", False)
                 End Try
         End If
         Catch ex As Exception
