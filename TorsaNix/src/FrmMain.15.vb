@@ -355,11 +355,10 @@ Partial Public Class FrmMain
             TxtMyTweaker6.Visible = True
             ' The stored tweak definitions are deleted only after BtnMyTweaker_Click has run with
             ' the cleared slots.
-            My.Computer.Registry.LocalMachine.DeleteSubKeyTree("SOFTWARE\TorsaNix\WinBubbles\MyTweaker")
+            ' False: a tree already gone after an earlier reset is no error.
+            My.Computer.Registry.LocalMachine.DeleteSubKeyTree("SOFTWARE\TorsaNix\WinBubbles\MyTweaker", False)
         Catch ex As Exception
-            ' A missing tree (ArgumentException) is expected after an earlier reset. Other
-            ' exceptions are reported, since the stored tweak definitions are still in place.
-            If TypeOf ex Is ArgumentException Then Exit Sub
+            ' A failure is reported, since the stored tweak definitions are still in place.
             MessageBox.Show("Error: My Tweaker could not be reset. " & ex.Message, "Winbubble 1.70", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub

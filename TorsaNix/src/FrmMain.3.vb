@@ -386,14 +386,11 @@ Partial Public Class FrmMain
             TxtMyTweaker6.Visible = True
 
             ' Removes the MyTweaker key and everything under it, so a later LoadMyTweaker finds no
-            ' "Opt1" and stops at once.
-            My.Computer.Registry.LocalMachine.DeleteSubKeyTree("SOFTWARE\TorsaNix\WinBubbles\MyTweaker")
+            ' "Opt1" and stops at once. With False, a key already gone after an earlier reset is no
+            ' error.
+            My.Computer.Registry.LocalMachine.DeleteSubKeyTree("SOFTWARE\TorsaNix\WinBubbles\MyTweaker", False)
         Catch ex As Exception
-            ' A missing key (ArgumentException) ends the method quietly. Any other exception is
-            ' reported, since the stored tweak definitions are still in place.
-            If TypeOf ex Is ArgumentException Then
-                Exit Sub
-            End If
+            ' A failure is reported, since the stored tweak definitions are still in place.
             MessageBox.Show("Error: My Tweaker could not be reset. " & ex.Message, "Winbubble 1.70", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
