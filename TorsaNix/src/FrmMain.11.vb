@@ -34,82 +34,50 @@ Partial Public Class FrmMain
                     BtnContextComp_Click(BtnContextComp, System.EventArgs.Empty)
                     MessageBox.Show("Selected Context Menu item has been removed.", "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ElseIf LCase(LstContextMenu.Tag) = "ie" Then
-                    Try
-                        My.Computer.Registry.CurrentUser.DeleteSubKeyTree("Software\Microsoft\Internet Explorer\MenuExt\" & LstContextMenu.SelectedItem)
-                    Catch ex As Exception
-                        Throw
-                    End Try
+                    My.Computer.Registry.CurrentUser.DeleteSubKeyTree("Software\Microsoft\Internet Explorer\MenuExt\" & LstContextMenu.SelectedItem)
                     MessageBox.Show("Selected Context Menu item has been removed.", "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     BtnContextComp_Click(BtnContextInternet, System.EventArgs.Empty)
                 ElseIf LCase(LstContextMenu.Tag) = "cp" Then
-                    Try
-                        ' HKEY_CLASSES_ROOT merges per-user and machine-wide classes, so this
-                        ' delete can need administrator rights. Any failure goes to the outer
-                        ' handler, which skips the list refresh.
-                        My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("CLSID\{5399E694-6CE5-4D6C-8FCE-1D8870FDCBA0}\shell\" & LstContextMenu.SelectedItem)
-                    Catch ex As Exception
-                        Throw
-                    End Try
+                    ' HKEY_CLASSES_ROOT merges per-user and machine-wide classes, so this
+                    ' delete can need administrator rights. Any failure goes to the outer
+                    ' handler, which skips the list refresh.
+                    My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("CLSID\{5399E694-6CE5-4D6C-8FCE-1D8870FDCBA0}\shell\" & LstContextMenu.SelectedItem)
                     BtnContextComp_Click(BtnContextCP, System.EventArgs.Empty)
                     MessageBox.Show("Selected Context Menu item has been removed.", "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ElseIf LCase(LstContextMenu.Tag) = "desktop" Then
-                    Try
-                        ' The display name "Open command prompt here" belongs to the verb key
-                        ' "cmd".
-                        If Trim(LstContextMenu.SelectedItem).ToLower = "open command prompt here" Then
-                            My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("Directory\Background\shell\cmd")
-                        Else
-                            My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("Directory\Background\shell\" & LstContextMenu.SelectedItem)
-                        End If
-                    Catch ex As Exception
-                        Throw
-                    End Try
+                    ' The display name "Open command prompt here" belongs to the verb key
+                    ' "cmd".
+                    If Trim(LstContextMenu.SelectedItem).ToLower = "open command prompt here" Then
+                        My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("Directory\Background\shell\cmd")
+                    Else
+                        My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("Directory\Background\shell\" & LstContextMenu.SelectedItem)
+                    End If
                     BtnContextComp_Click(BtnContextDesktop, System.EventArgs.Empty)
                     MessageBox.Show("Selected Context Menu item has been removed.", "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ElseIf LCase(LstContextMenu.Tag) = "network" Then
-                    Try
-                        My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("CLSID\{F02C1A0D-BE21-4350-88B0-7367FC96EF3C}\shell\" & LstContextMenu.SelectedItem)
-                    Catch ex As Exception
-                        Throw
-                    End Try
+                    My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("CLSID\{F02C1A0D-BE21-4350-88B0-7367FC96EF3C}\shell\" & LstContextMenu.SelectedItem)
                     BtnContextComp_Click(BtnContextNetwork, System.EventArgs.Empty)
                     MessageBox.Show("Selected Context Menu item has been removed.", "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ElseIf LCase(LstContextMenu.Tag) = "startmenu" Then
-                    Try
-                        My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("Directory\shell\" & LstContextMenu.SelectedItem)
-                    Catch ex As Exception
-                        Throw
-                    End Try
+                    My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("Directory\shell\" & LstContextMenu.SelectedItem)
                     BtnContextComp_Click(BtnContextStartMenu, System.EventArgs.Empty)
                     MessageBox.Show("Selected Context Menu item has been removed.", "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ElseIf LCase(LstContextMenu.Tag) = "explorerallfiles" Then
-                    Try
-                        My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("*\shell\" & LstContextMenu.SelectedItem)
-                    Catch ex As Exception
-                        Throw
-                    End Try
+                    My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("*\shell\" & LstContextMenu.SelectedItem)
                     BtnContextComp_Click(BtnContextExplorerAllfiles, System.EventArgs.Empty)
                     MessageBox.Show("Selected Context Menu item has been removed.", "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ElseIf LCase(LstContextMenu.Tag) = "drive" Then
-                    Try
-                        My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("drive\shell\" & LstContextMenu.SelectedItem)
-                    Catch ex As Exception
-                        Throw
-                    End Try
+                    My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("drive\shell\" & LstContextMenu.SelectedItem)
                     BtnContextComp_Click(BtnContextDisk, System.EventArgs.Empty)
                     MessageBox.Show("Selected Context Menu item has been removed.", "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ElseIf LCase(LstContextMenu.Tag) = "individual" Then
-                    Try
-                        ' The extension's default value names its ProgID, and the verbs live under
-                        ' that ProgID. For example, ".txt" with default "txtfile" gives
-                        ' "txtfile\shell\<item>". If the extension has no default value, nothing
-                        ' is deleted and an error is shown.
-                        Dim progId As String = CStr(Registry.GetValue("HKEY_CLASSES_ROOT" & "\" & CbFileType2.Text, Nothing, Nothing))
-                        If String.IsNullOrEmpty(progId) Then Throw New InvalidOperationException("The selected file type has no associated program.")
-                        My.Computer.Registry.ClassesRoot.DeleteSubKeyTree(progId + "\shell\" & LstContextMenu.SelectedItem)
-                    Catch ex As Exception
-                        Throw
-                    End Try
+                    ' The extension's default value names its ProgID, and the verbs live under
+                    ' that ProgID. For example, ".txt" with default "txtfile" gives
+                    ' "txtfile\shell\<item>". If the extension has no default value, nothing
+                    ' is deleted and an error is shown.
+                    Dim progId As String = CStr(Registry.GetValue("HKEY_CLASSES_ROOT" & "\" & CbFileType2.Text, Nothing, Nothing))
+                    If String.IsNullOrEmpty(progId) Then Throw New InvalidOperationException("The selected file type has no associated program.")
+                    My.Computer.Registry.ClassesRoot.DeleteSubKeyTree(progId + "\shell\" & LstContextMenu.SelectedItem)
                     CbFileType2_SelectedIndexChanged(CbFileType2, System.EventArgs.Empty)
                     MessageBox.Show("Selected Context Menu item has been removed.", "WinBubble", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ElseIf LCase(LstContextMenu.Tag) = "openwith" Then
