@@ -170,11 +170,9 @@ Partial Public Class FrmMain
                 SetOrDelete(IeMain, "Secondary Start Pages", If(Pages.Count = 0, Nothing, Pages.ToArray))
             End If
 
-            'Group Policy. ChkPreventAccessCMD and PreventAccessRegedit are each read from two keys.
+            'Group Policy
             ApplyCheck(ChkPreventAccessCMD, "HKEY_CURRENT_USER\Software\Policies\Microsoft\Windows\System", "DisableCMD", 1, 0)
-            ApplyCheck(ChkPreventAccessCMD, CuPolExp, "DisableCMD", 1, 0)
             ApplyCheck(PreventAccessRegedit, CuPolSys, "DisableRegistryTools", 1, 0)
-            ApplyCheck(PreventAccessRegedit, CuPolExp, "DisableRegistryTools", 1, 0)
             ApplyCheck(ChkRemovePWDchange, CuPolSys, "DisableChangePassword", 1, 0)
             ApplyCheck(ChkRemoveLockComp, CuPolSys, "DisableLockWorkstation", 1, 0)
             ApplyCheck(ChkRemoveLogOff, CuPolExp, "NoLogoff", 1, 0)
@@ -223,7 +221,7 @@ Partial Public Class FrmMain
             ' ReadRegInfo's last word on this box is ScanWithAntiVirus.
             ApplyCheck(ChkNotifyAntiVirusForAttachment, "HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Policies\Attachments", "ScanWithAntiVirus", 1, 0)
             If Pending(cbAutoRunBehavior) Then SetOrDelete(CuPolExp, "NoAutorun", If(LCase(cbAutoRunBehavior.Text).StartsWith("do not"), 1, 0))
-            ' Of the 1 and 2 tests in ReadRegInfo, the second one decides.
+            ' ReadRegInfo checks the box for 1 or 2.
             ApplyCheck(ChkAutoplayCheckBoxnotSet, CuPolExp, "DontSetAutoplayCheckbox", 2, 0)
             ApplyCheck(ChkRemoveSecurityTab, CuPolExp, "NoSecurityTab", 1, 0)
             ApplyCheck(ChkRemoveCDBurning, CuPolExp, "NoCDBurning", 1, 0)
